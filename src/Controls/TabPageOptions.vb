@@ -20,7 +20,7 @@ Public Class TabPageOptions
     Public Sub New()
 
         ' Impostazione
-        Me.Text = Common.EntityDescription 'ADD 15/03/2012 TS-TASK00016796
+        Me.Text = EntityDescription 'ADD 15/03/2012 TS-TASK00016796
         Me.UseVisualStyleBackColor = True
 
         ' Impostazione

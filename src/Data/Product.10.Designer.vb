@@ -918,5 +918,55 @@ Partial Public Class Product
     '''</summary>
     Public Delegate Sub CategoryForEntityRowChangeEventHandler(ByVal sender As Object, ByVal e As CategoryForEntityRowChangeEvent)
     
+    '''<summary>
+    '''Row event handler
+    '''</summary>
+    Public Delegate Sub FeatureRowChangeEventHandler(ByVal sender As Object, ByVal e As FeatureRowChangeEvent)
+    
+    '''<summary>
+    '''Row event handler
+    '''</summary>
+    Public Delegate Sub EntityRowChangeEventHandler(ByVal sender As Object, ByVal e As EntityRowChangeEvent)
+    
+    '''<summary>
+    '''Row event handler
+    '''</summary>
+    Public Delegate Sub Entity_DetailsRowChangeEventHandler(ByVal sender As Object, ByVal e As Entity_DetailsRowChangeEvent)
+    
+    '''<summary>
+    '''Row event handler
+    '''</summary>
+    Public Delegate Sub Entity_HistoryRowChangeEventHandler(ByVal sender As Object, ByVal e As Entity_HistoryRowChangeEvent)
+    
+    '''<summary>
+    '''Row event handler
+    '''</summary>
+    Public Delegate Sub Entity_SupplierRowChangeEventHandler(ByVal sender As Object, ByVal e As Entity_SupplierRowChangeEvent)
+    
+    '''<summary>
+    '''Row event handler
+    '''</summary>
+    Public Delegate Sub ProductRowChangeEventHandler(ByVal sender As Object, ByVal e As ProductRowChangeEvent)
+    
+    '''<summary>
+    '''Row event handler
+    '''</summary>
+    Public Delegate Sub IVARowChangeEventHandler(ByVal sender As Object, ByVal e As IVARowChangeEvent)
+    
+    '''<summary>
+    '''Row event handler
+    '''</summary>
+    Public Delegate Sub CategoryRowChangeEventHandler(ByVal sender As Object, ByVal e As CategoryRowChangeEvent)
+    
+    '''<summary>
+    '''Row event handler
+    '''</summary>
+    Public Delegate Sub EntityForClientRowChangeEventHandler(ByVal sender As Object, ByVal e As EntityForClientRowChangeEvent)
+    
+    '''<summary>
+    '''Row event handler
+    '''</summary>
+    Public Delegate Sub EntityForListRowChangeEventHandler(ByVal sender As Object, ByVal e As EntityForListRowChangeEvent)
+    
 End Class
 End Namespace

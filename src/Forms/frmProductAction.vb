@@ -29,7 +29,7 @@ Public Class frmProductAction
         Select Case m_Action
             Case ActionType.Load
                 Me.Text = Rules.Setting.Common.EntityDescription & ": carico"
-            Case ActionType.Remove
+            Case ActionType.UnLoad
                 Me.Text = Rules.Setting.Common.EntityDescription & ": scarico"
                 ' In a removal the price and VAT boxes are only hidden, not cleared. Lookups still
                 ' fill them, and btnProductAdd still copies them into the row.

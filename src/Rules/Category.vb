@@ -15,7 +15,7 @@ Namespace Rules
     Friend Sub [AddNew](ByVal Description As String, _
                         ByVal Discount As Single, _
                         Optional ByVal CommandConnection As CommandConnection = Nothing)
-      Common.HavePermission(EntityName, Common.PermitionType.Modify)
+      HavePermission(EntityName, PermitionType.Modify)
       Dim isLocalTransaction As Boolean = False
       Try
         ' As elsewhere in this module, commit, rollback and close happen only on a connection this
@@ -54,7 +54,7 @@ Namespace Rules
                         ByVal Description As String, _
                         ByVal Discount As Single, _
                         Optional ByVal CommandConnection As CommandConnection = Nothing)
-      Common.HavePermission(EntityName, Common.PermitionType.Modify)
+      HavePermission(EntityName, PermitionType.Modify)
       Dim isLocalTransaction As Boolean = False
       Try
         If IsNothing(CommandConnection) Then
@@ -86,7 +86,7 @@ Namespace Rules
     ''' Deletes by id alone, and this method itself removes no client links.
     ''' </summary>
     Friend Sub [Delete](ByVal Id As Integer, Optional ByVal CommandConnection As CommandConnection = Nothing)
-      Common.HavePermission(EntityName, Common.PermitionType.Modify)
+      HavePermission(EntityName, PermitionType.Modify)
       Dim isLocalTransaction As Boolean = False
       Try
         If IsNothing(CommandConnection) Then
@@ -110,7 +110,7 @@ Namespace Rules
     ''' Categories are returned sorted by description.
     ''' </summary>
     Friend Function [GetList](Optional ByVal CommandConnection As CommandConnection = Nothing) As CategoryDataTable
-      Common.HavePermission(EntityName, Common.PermitionType.Read)
+      HavePermission(EntityName, PermitionType.Read)
       Dim isLocalTransaction As Boolean = False
       Try
         If IsNothing(CommandConnection) Then
@@ -134,7 +134,7 @@ Namespace Rules
     ''' </summary>
     Friend Function [GetSingle](ByVal Id As Long, _
                                 Optional ByVal CommandConnection As CommandConnection = Nothing) As CategoryDataTable
-      Common.HavePermission(EntityName, Common.PermitionType.Read)
+      HavePermission(EntityName, PermitionType.Read)
       Dim isLocalTransaction As Boolean = False
       Try
         If IsNothing(CommandConnection) Then

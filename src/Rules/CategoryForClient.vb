@@ -15,7 +15,7 @@ Namespace Rules
     ''' call on the same connection.
     ''' </summary>
     Friend Sub [AddNew](ByVal DT As CategoryForClientDataTable, Optional ByVal CommandConnection As CommandConnection = Nothing)
-      Common.HavePermission(EntityName, Common.PermitionType.Modify)
+      HavePermission(EntityName, PermitionType.Modify)
       Dim isLocalTransaction As Boolean = False
       Try
         ' When no connection is given, this method opens its own and is then the only one to
@@ -75,7 +75,7 @@ Namespace Rules
 
 #Region "DELETE"
     Friend Sub [Delete](ByVal DT As CategoryForClientDataTable, Optional ByVal CommandConnection As CommandConnection = Nothing)
-      Common.HavePermission(EntityName, Common.PermitionType.Modify)
+      HavePermission(EntityName, PermitionType.Modify)
       Dim isLocalTransaction As Boolean = False
       Try
         If IsNothing(CommandConnection) Then
@@ -103,7 +103,7 @@ Namespace Rules
                         ByVal IdCategory As Integer, _
                         Optional ByVal CommandConnection As CommandConnection = Nothing)
       ' This check also runs once per row when called from the table overload.
-      Common.HavePermission(EntityName, Common.PermitionType.Modify)
+      HavePermission(EntityName, PermitionType.Modify)
       Dim isLocalTransaction As Boolean = False
       Try
         If IsNothing(CommandConnection) Then
@@ -174,7 +174,7 @@ Namespace Rules
         Dim DTClient As PeopleClientLibrary.Data.People.EntityDataTable = PeopleClientLibrary.Rules.Entity.GetList(New PeopleClientLibrary.Rules.Entity.SearchFilter(), Nothing)
         Dim clientRows As PeopleClientLibrary.Data.People.EntityRow()
         For Each dataRow As CategoryForClientRow In DT
-          clientRows = DirectCast(DTClient.Select(DTClient.IdColumn.Caption & "=" & dataRow.IdClient), EntityRow())
+          clientRows = DirectCast(DTClient.Select(DTClient.IdColumn.Caption & "=" & dataRow.IdClient), PeopleClientLibrary.Data.People.EntityRow())
           If clientRows.Length > 0 Then
             dataRow.ClientName = clientRows(0).NameComplete
             dataRow.Address = clientRows(0).AddressComplete

@@ -230,14 +230,17 @@ Public Module CategoryForEntity
             Dim myQ As String
             Dim dtentitycategory As New Data.Product.CategoryForEntityDataTable
             Dim dtclientcategory As New Data.Product.CategoryForClientDataTable
-            ' A client reaches a product through any category they share. This reads the Total
-            ' stored on the link table, not the price-times-discount value that GetList computes.
+            Dim dtEntity As New Data.Product.EntityDataTable, dtCategory As New Data.Product.CategoryDataTable
+            ' A client reaches a product through any category they share. Total is the product price
+            ' times the category discount, as GetList computes it.
             myQ = "SELECT " & _
             dtentitycategory.TableName & "." & dtentitycategory.IdEntityColumn.Caption & ", " & _
             dtclientcategory.TableName & "." & dtclientcategory.IdClientColumn.Caption & ", " & _
-            dtentitycategory.TableName & "." & dtentitycategory.TotalColumn.Caption & " " & _
-            "FROM " & dtentitycategory.TableName & " INNER JOIN " & dtclientcategory.TableName & " ON " & _
-            dtentitycategory.TableName & "." & dtentitycategory.IdCategoryColumn.Caption & "=" & dtclientcategory.TableName & "." & dtclientcategory.IdCategoryColumn.Caption & " WHERE " & _
+            dtEntity.TableName & "." & dtEntity.PriceColumn.Caption & "*" & dtCategory.TableName & "." & dtCategory.DiscountColumn.Caption & " AS " & dtentitycategory.TotalColumn.Caption & " " & _
+            "FROM " & dtEntity.TableName & " INNER JOIN (" & dtCategory.TableName & " INNER JOIN (" & dtentitycategory.TableName & " INNER JOIN " & dtclientcategory.TableName & " ON " & _
+            dtentitycategory.TableName & "." & dtentitycategory.IdCategoryColumn.Caption & "=" & dtclientcategory.TableName & "." & dtclientcategory.IdCategoryColumn.Caption & _
+            ") ON " & dtCategory.TableName & "." & dtCategory.IdColumn.Caption & "=" & dtentitycategory.TableName & "." & dtentitycategory.IdCategoryColumn.Caption & _
+            ") ON " & dtEntity.TableName & "." & dtEntity.IdColumn.Caption & "=" & dtentitycategory.TableName & "." & dtentitycategory.IdEntityColumn.Caption & " WHERE " & _
             dtentitycategory.TableName & "." & dtentitycategory.IdEntityColumn.Caption & " = " & Long.Parse(IdEntity) & " AND " & _
             dtclientcategory.TableName & "." & dtclientcategory.IdClientColumn.Caption & " = " & IdClient
 

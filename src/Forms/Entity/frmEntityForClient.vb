@@ -44,12 +44,12 @@ Public Class frmEntityForClient
 
             ' Acts as an upsert keyed on product and client: a client already listed gets its
             ' price changed instead of a second row.
-            Dim dt As Data.Product.EntityForClientDataTable = EntityForClient.GetSingle(CInt(m_Id), CInt(Me.cmbClient.SelectedValue), Nothing)
+            Dim dt As Data.Product.EntityForClientDataTable = Rules.EntityForClient.GetSingle(CInt(m_Id), CInt(Me.cmbClient.SelectedValue), Nothing)
 
             If dt.Rows.Count = 0 Then
-                EntityForClient.AddNew(CInt(Me.m_Id), CInt(Me.cmbClient.SelectedValue), CDbl(Me.txtPrice.Value), Me.cmbClient.SelectedName, Nothing)
+                Rules.EntityForClient.AddNew(CInt(Me.m_Id), CInt(Me.cmbClient.SelectedValue), CDbl(Me.txtPrice.Value), Me.cmbClient.SelectedName, Nothing)
             Else
-                EntityForClient.Modify(CInt(Me.m_Id), CInt(Me.cmbClient.SelectedValue), CDbl(Me.txtPrice.Value), Me.cmbClient.SelectedName, Nothing)
+                Rules.EntityForClient.Modify(CInt(Me.m_Id), CInt(Me.cmbClient.SelectedValue), CDbl(Me.txtPrice.Value), Me.cmbClient.SelectedName, Nothing)
             End If
 
             Me.lv_Fill()
@@ -70,7 +70,7 @@ Public Class frmEntityForClient
                 Dim res As DialogResult = MessageBox.Dialog.Show("Sei sicuro?", "Eliminazione riga...", MessageBoxButtons.YesNo, MessageBox.Dialog.Icon.Question)
                 If res = System.Windows.Forms.DialogResult.Yes Then
                     ' Only the first selected row is deleted, even when several are selected.
-                    EntityForClient.Delete(CInt(m_Id), CInt(Me.lv.SelectedItems(0).Tag), Nothing)
+                    Rules.EntityForClient.Delete(CInt(m_Id), CInt(Me.lv.SelectedItems(0).Tag), Nothing)
                     Me.lv_Fill()
                 End If
             End If
@@ -89,7 +89,7 @@ Public Class frmEntityForClient
         Try
             Me.lv.Items.Clear()
 
-            Dim dt As EntityForClientDataTable = EntityForClient.GetList(Me.m_Id, 0)
+            Dim dt As EntityForClientDataTable = Rules.EntityForClient.GetList(Me.m_Id, 0)
 
             Dim oListItem As Windows.Forms.ListViewItem
             Dim oRow As EntityForClientRow

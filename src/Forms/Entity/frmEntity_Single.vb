@@ -120,8 +120,8 @@ Public Class frmEntity_Single
 
             txtProductNote.Text = DR.ProductNote
 
-            m_DT_D = Entity_Details.GetList(m_Id)
-            m_DT_S = Entity_Supplier.GetList(m_Id)
+            m_DT_D = Rules.Entity_Details.GetList(m_Id)
+            m_DT_S = Rules.Entity_Supplier.GetList(m_Id)
 
             ' Setting Checked to True raises CheckedChanged. That handler rebuilds the component
             ' list from m_DT_D and overwrites txtPrice with the computed total, so m_DT_D must be
@@ -142,7 +142,7 @@ Public Class frmEntity_Single
 
             If DGW.RowCount > 0 Then DGW.Rows(0).Selected = True
 
-            GV_Feature.Features = Feature.GetList(m_Id, Nothing)
+            GV_Feature.Features = Rules.Feature.GetList(m_Id, Nothing)
 
             lvSupplier_Fill()
 

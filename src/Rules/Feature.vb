@@ -1,0 +1,120 @@
+Namespace Rules
+''' <summary>
+''' A product's stored feature values (table Feature); the feature definitions are the host's.
+''' </summary>
+Public Module Feature
+
+    ''' <summary>
+    ''' The host's feature definitions for this library, each with the product's stored value when
+    ''' it has one. The definitions live in the host's own database, so no connection of ours goes
+    ''' with them.
+    ''' </summary>
+    Public Function GetList(ByVal IdEntity As Long, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing) As DataPLAN_SDK.Data.Common.Feature_Entity_DefaultDataTable
+        DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Read)
+        Dim Local As Boolean = False
+        Try
+            If IsNothing(CommandConnection) Then
+                Local = True
+                CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
+            End If
+            Dim DT As New Data.Product.FeatureDataTable
+            DT = DataPLAN_SDK.Rules.DataAccess.cmdSelect(DT, "SELECT * FROM " & DT.TableName & " WHERE " & DT.IdColumn.Caption & "=" & IdEntity, CommandConnection)
+            Dim DTD As DataPLAN_SDK.Data.Common.Feature_Entity_DefaultDataTable = DataPLAN_SDK.Rules.Common.Feature_Entity_Default.GetList(Setting.Common.EntityName, Nothing)
+            For Each DR As DataPLAN_SDK.Data.Common.Feature_Entity_DefaultRow In DTD.Rows
+                For Each DR_F As Data.Product.FeatureRow In DT.Rows
+                    If DR_F.IdFeature = CStr(DR.IdFeature) Then DR.FeatureValue = DR_F.Item(DT.FeatureValueColumn).ToString
+                Next
+            Next
+            GetList = DTD
+            If Local Then CommandConnection.Transaction.Commit()
+        Catch ex As Exception
+            If Local Then CommandConnection.Transaction.Rollback()
+            Throw ex
+        Finally
+            If Local Then CommandConnection.Connection.Close()
+        End Try
+    End Function
+
+    Friend Sub AddNew(ByVal IdEntity As Long, ByVal IdFeature As String, ByVal FeatureValue As String, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing)
+        DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Save)
+        Dim Local As Boolean = False
+        Try
+            If IsNothing(CommandConnection) Then
+                Local = True
+                CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
+            End If
+            Dim DT As New Data.Product.FeatureDataTable
+            Dim DR As Data.Product.FeatureRow = DT.NewRow
+            DR.Id = IdEntity
+            DR.IdFeature = IdFeature
+            DR.FeatureValue = FeatureValue
+            DT.Rows.Add(DR)
+            DataPLAN_SDK.Rules.DataAccess.cmdInsert(DT, CommandConnection, False)
+            If Local Then CommandConnection.Transaction.Commit()
+        Catch ex As Exception
+            If Local Then CommandConnection.Transaction.Rollback()
+            Throw ex
+        Finally
+            If Local Then CommandConnection.Connection.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Removes every stored feature value of the product.
+    ''' </summary>
+    Friend Sub Delete(ByVal IdEntity As Long, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing)
+        DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Save)
+        Dim Local As Boolean = False
+        Try
+            If IsNothing(CommandConnection) Then
+                Local = True
+                CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
+            End If
+            Dim DT As New Data.Product.FeatureDataTable
+            DataPLAN_SDK.Rules.DataAccess.cmdDelete(DT.TableName, " WHERE " & DT.IdColumn.Caption & " = " & IdEntity, CommandConnection)
+            If Local Then CommandConnection.Transaction.Commit()
+        Catch ex As Exception
+            If Local Then CommandConnection.Transaction.Rollback()
+            Throw ex
+        Finally
+            If Local Then CommandConnection.Connection.Close()
+        End Try
+    End Sub
+
+    ''' <summary>
+    ''' Drops the stored values of every feature the host no longer defines for this library (all
+    ''' of them when it defines none). The host's ids go in as parameters.
+    ''' </summary>
+    Friend Sub UpDateFeature(Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing)
+        DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Save)
+        Dim Local As Boolean = False
+        Try
+            If IsNothing(CommandConnection) Then
+                Local = True
+                CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
+            End If
+            Dim DT As New Data.Product.FeatureDataTable
+            Dim Cmd As System.Data.IDbCommand = CommandConnection.Connection.CreateCommand()
+            Cmd.Transaction = CommandConnection.Transaction
+            Dim Names As New List(Of String)
+            For Each DR As DataPLAN_SDK.Data.Common.Feature_Entity_DefaultRow In DataPLAN_SDK.Rules.Common.Feature_Entity_Default.GetList(Setting.Common.EntityName, Nothing).Rows
+                Dim P As System.Data.IDbDataParameter = Cmd.CreateParameter()
+                P.ParameterName = "@p" & Names.Count
+                P.Value = CStr(DR.IdFeature)
+                Cmd.Parameters.Add(P)
+                Names.Add(P.ParameterName)
+            Next
+            Cmd.CommandText = "DELETE FROM " & DT.TableName
+            If Names.Count > 0 Then Cmd.CommandText &= " WHERE " & DT.IdFeatureColumn.Caption & " NOT IN (" & String.Join(",", Names) & ")"
+            Cmd.ExecuteNonQuery()
+            If Local Then CommandConnection.Transaction.Commit()
+        Catch ex As Exception
+            If Local Then CommandConnection.Transaction.Rollback()
+            Throw ex
+        Finally
+            If Local Then CommandConnection.Connection.Close()
+        End Try
+    End Sub
+
+End Module
+End Namespace
