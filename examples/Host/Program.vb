@@ -13,7 +13,7 @@ Public Module Program
         DataPLAN_SDK.Rules.Setting.SettingArchive.ArchiveCurrent = IO.Path.GetFileName(folder)
         Dim file As String = IO.Path.Combine(folder, "ProductLibrary.mdb")
         If Not IO.File.Exists(file) Then
-            Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file)
+            Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & file & ";Journal Mode=WAL")
                 cn.Open()
                 Using cmd = cn.CreateCommand()
                     cmd.CommandText = IO.File.ReadAllText(IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "ProductLibrary.sql"))

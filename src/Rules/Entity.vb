@@ -177,13 +177,14 @@ Partial Public Module Entity
 
             Dim DT As New Data.Product.EntityDataTable
             DT = GetSingle(IdProduct, CommandConnection)
+            Dim OldQuantity As Single = DT.Rows(0).Item(DT.QuantityColumn)
             CopyRow(DT_M.Rows(0), DT.Rows(0), DT)
             DataPLAN_SDK.Rules.DataAccess.cmdModify(DT, CommandConnection)
 
             AddHistory(DT, DataPLAN_SDK.Rules.Common.Trash.ActionType.Update, CommandConnection)
 
             For Each DR As Data.Product.Entity_DetailsRow In Entity_Details.GetList(IdProduct).Rows
-                LoadQuantity(DR.IdDetail, DR.Quantity * DT_M.Rows(0)(DT_M.QuantityColumn), CommandConnection)
+                LoadQuantity(DR.IdDetail, DR.Quantity * OldQuantity, CommandConnection)
             Next
 
             Entity_Details.Delete(IdProduct, CommandConnection)

@@ -4,10 +4,10 @@ Namespace xPlanToolkit.Common.DataTable
 
     Public NotInheritable Class Utility
 
-        ' Copies into target every column of table that source's table also has.
+        ' Copies into target every non-empty value of the columns of table that source's table also has.
         Public Shared Sub CopyRow(source As DataRow, target As DataRow, table As Global.System.Data.DataTable)
             For Each col As DataColumn In table.Columns
-                If source.Table.Columns.Contains(col.ColumnName) Then target(col.ColumnName) = source(col.ColumnName)
+                If source.Table.Columns.Contains(col.ColumnName) AndAlso Not IsDBNull(source(col.ColumnName)) Then target(col.ColumnName) = source(col.ColumnName)
             Next
         End Sub
 

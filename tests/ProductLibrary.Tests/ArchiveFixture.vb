@@ -17,7 +17,7 @@ Public Class ArchiveFixture
 
     ''' <summary>Runs SQL on the archive, or on another SQLite file of the archive folder.</summary>
     Public Function Exec(ByVal sql As String, Optional ByVal file As String = "ProductLibrary.mdb") As Object
-        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(Folder, file))
+        Using cn As New Mono.Data.Sqlite.SqliteConnection("Data Source=" & IO.Path.Combine(Folder, file) & ";Journal Mode=WAL")
             cn.Open()
             Using cmd = cn.CreateCommand()
                 cmd.CommandText = sql
@@ -32,6 +32,20 @@ Public Class ArchiveFixture
             Exec("DELETE FROM " & t)
         Next
     End Sub
+
+    '''<summary>Adds a product through the rules, with one supplier; returns its id.</summary>
+    Public Function AddProduct(ByVal code As String, Optional ByVal price As Double = 10, Optional ByVal quantity As Single = 5, _
+                               Optional ByVal details As ProductLibrary.Data.Product.Entity_DetailsDataTable = Nothing) As Long
+        Dim dt As New ProductLibrary.Data.Product.EntityDataTable
+        Dim dr = dt.NewEntityRow()
+        dr.Code = code : dr.Description = "Prodotto " & code : dr.Price = price : dr.Quantity = quantity
+        dr.IsAssembled = details IsNot Nothing : dr.StockMinimal = 2
+        dt.Rows.Add(dr)
+        Dim ds As New ProductLibrary.Data.Product.Entity_SupplierDataTable
+        ds.AddEntity_SupplierRow(0, "1", "Fornitore", price / 2)
+        Return ProductLibrary.Rules.Entity.AddNew(dt, If(details, New ProductLibrary.Data.Product.Entity_DetailsDataTable), ds, _
+            DataPLAN_SDK.Rules.Common.Feature_Entity_Default.GetList("ProductLibrary", Nothing))
+    End Function
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Try

@@ -149,6 +149,7 @@ Partial Class frmEntity
         Me.ColumnHeader3.Text = "Quantità"
         Me.ColumnHeader3.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ColumnHeader4.Text = "Scorta min."
+        Me.ColumnHeader4.Width = 75
         Me.ColumnHeader4.TextAlign = System.Windows.Forms.HorizontalAlignment.Right
         Me.ColumnHeader5.Text = "Prezzo"
         Me.ColumnHeader5.TextAlign = System.Windows.Forms.HorizontalAlignment.Right

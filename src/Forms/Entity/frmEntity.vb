@@ -302,7 +302,7 @@ Public Class frmEntity
             txtPriceFrom.Text = m_Filter.PriceFrom
             txtPriceTo.Text = m_Filter.PriceTo
             cmbAssembled.SelectedIndex = If(m_Filter.IsAssembled = String.Empty, 0, If(CBool(m_Filter.IsAssembled), 1, 2))
-            If m_Filter.IdSupplier <> String.Empty Then cmbSupplier.SelectedValue = m_Filter.IdSupplier
+            cmbSupplier.SelectedValue = If(m_Filter.IdSupplier = String.Empty, Nothing, CObj(CInt(m_Filter.IdSupplier)))
             GV_Feature.Features = m_Filter.Feature
         End Sub
 
