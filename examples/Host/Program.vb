@@ -77,6 +77,8 @@ Public Class frmHost
 
         txtUser.Text = DataPLAN_SDK.Rules.Security.UserName
         dtFrom.Value = Date.Today.AddMonths(-1)
+        dtFrom.Width = 220
+        dtTo.Width = 220
         btnHistory.Text = "Cerca"
         AddPage(tabs, "Storico", gvHistory, txtUser, dtFrom, dtTo, btnHistory)
     End Sub
@@ -84,7 +86,13 @@ Public Class frmHost
     Private Sub AddPage(ByVal tabs As TabControl, ByVal title As String, ByVal main As Control, ByVal ParamArray bar() As Control)
         Dim page As New TabPage(title)
         main.Dock = DockStyle.Fill
-        If TypeOf main Is DataGridView Then DirectCast(main, DataGridView).SelectionMode = DataGridViewSelectionMode.FullRowSelect
+        If TypeOf main Is DataGridView Then
+            With DirectCast(main, DataGridView)
+                .SelectionMode = DataGridViewSelectionMode.FullRowSelect
+                .ReadOnly = True
+                .AllowUserToAddRows = False
+            End With
+        End If
         page.Controls.Add(main)
         If bar.Length > 0 Then
             Dim panel As New FlowLayoutPanel With {.Dock = DockStyle.Top, .Height = 32}

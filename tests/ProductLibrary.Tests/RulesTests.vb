@@ -204,6 +204,64 @@ Public Class RulesTests
         Feature.UpDateFeature()
         Assert.Equal(0L, fx.Exec("SELECT COUNT(*) FROM Feature"))
     End Sub
+    <Fact> _
+    Public Sub ZProbeFeatures()
+        Dim color = FeatureDefault.AddNew(Name, "Colore", 0), note = FeatureDefault.AddNew(Name, "Note", 5)
+        Dim f = FeatureDefault.GetList(Name)
+        Probe(3)
+        f.Rows(0)("FeatureValue") = "rosso" : f.Rows(1)("FeatureValue") = "per esterni"
+        Probe(4)
+        Dim a = Add(Card("A"), features:=f)
+        Probe(5)
+        f.Rows(0)("FeatureValue") = "blu" : f.Rows(1)("FeatureValue") = "da interni"
+        Probe(6)
+        Dim b = Add(Card("B"), features:=f)
+        Probe(7)
+        Assert.Equal({"rosso", "per esterni"}, Col(Feature.GetList(a), "FeatureValue"))
+        Probe(8)
+        Dim s As New Entity.SearchFilter
+        Probe(9)
+        s.Feature.Rows(0)("FeatureValue") = "rosso"
+        Probe(10)
+        Assert.Equal({"A"}, Col(Entity.GetList(s)))
+        Probe(11)
+        s.Feature_Clear() : s.Feature.Rows(1)("FeatureValue") = "interni"
+        Probe(12)
+        Assert.Equal({"B"}, Col(Entity.GetList(s)))
+        Probe(13)
+        s.Feature.Rows(0)("FeatureValue") = "rosso"
+        Probe(14)
+        Assert.Empty(Col(Entity.GetList(s)))
+        Probe(15)
+        f.Rows(0)("FeatureValue") = "verde"
+        Probe(16)
+        Modify(Card("B", id:=b), features:=f)
+        Probe(17)
+        Assert.Equal({"verde", "da interni"}, Col(Feature.GetList(b), "FeatureValue"))
+        Probe(18)
+        fx.Exec("DELETE FROM Feature_Entity_Default WHERE IdFeature=" & note, "DataPLAN_SDK.db")
+        Probe(19)
+        Feature.UpDateFeature()
+        Probe(20)
+        Assert.Equal("2 " & color, fx.Exec("SELECT COUNT(*) || ' ' || MAX(IdFeature) FROM Feature"))
+        Probe(21)
+        fx.Exec("DELETE FROM Feature_Entity_Default", "DataPLAN_SDK.db")
+        Probe(22)
+        Feature.UpDateFeature()
+        Probe(23)
+        Assert.Equal(0L, fx.Exec("SELECT COUNT(*) FROM Feature"))
+        Probe(24)
+    End Sub
+    Private Sub Probe(n As Integer)
+        For Each f In {"ProductLibrary.mdb", "DataPLAN_SDK.db"}
+            Try
+                fx.Exec("SELECT 1", f)
+            Catch ex As Exception
+                Console.WriteLine("LOCKED after line " & n & " " & f)
+            End Try
+        Next
+    End Sub
+
 
     <Fact> _
     Public Sub PriceForAClientIsTheLowestItCanHave()

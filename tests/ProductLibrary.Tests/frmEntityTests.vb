@@ -77,7 +77,7 @@ Public Class frmEntityTests
         Dialog.Answer = Function(text, title) DialogResult.Yes
         frm.btnTrash.PerformClick()
         Assert.Empty(Codes())
-        Assert.Equal(1L, fx.Exec("SELECT IsTrashed FROM Entity WHERE Id = " & id))
+        Assert.True(CBool(fx.Exec("SELECT IsTrashed FROM Entity WHERE Id = " & id)))
     End Sub
 
     <Fact> _
@@ -129,18 +129,25 @@ Public Class frmEntityTests
         Dim dt = Entity.GetSingle(id)
         dt.Rows(0)("Quantity") = 3
         Entity.Action(dt, Entity.ActionType.Load)
-        Assert.Equal(8.0F, Entity.GetSingle(id).Rows(0)("Quantity"))
+        Assert.Equal(8.0F, CSng(Entity.GetSingle(id).Rows(0)("Quantity")))
         dt.Rows(0)("Quantity") = 6
         Entity.Action(dt, Entity.ActionType.UnLoad)
-        Assert.Equal(2.0F, Entity.GetSingle(id).Rows(0)("Quantity"))
+        Assert.Equal(2.0F, CSng(Entity.GetSingle(id).Rows(0)("Quantity")))
     End Sub
 
     <Fact> _
-    Public Sub ClientPricesAndModifiedProductShowAfterRefresh()
+    Public Sub ClientPricesOpenForTheProduct()
         Dim id As Integer = fx.AddProduct("C1")
-        Open()
         EntityForClient.AddNew(id, 7, 8.5, "Cliente")
-        Assert.Equal(8.5, EntityForClient.GetPrice(id, 7))
+        Using f As New frmEntityForClient(id)
+            Assert.Equal(1, f.lv.Items.Count)
+        End Using
+    End Sub
+
+    <Fact> _
+    Public Sub RefreshShowsTheModifiedProductSelected()
+        Dim id As Integer = fx.AddProduct("M1")
+        Open()
         fx.Exec("UPDATE Entity SET Description = 'Cambiato' WHERE Id = " & id)
         frm.Grid_Fill(id)
         Assert.Equal("Cambiato", frm.lv.SelectedItems(0).SubItems(1).Text)
