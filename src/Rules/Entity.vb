@@ -877,7 +877,7 @@ Partial Public Module Entity
             End If
 
             If Description <> String.Empty Then
-                Condition &= DT_E.DescriptionColumn.Caption & " LIKE '%" & Replace(Description, "'", "''") & "%' AND "
+                Condition &= DT_E.TableName & "." & DT_E.DescriptionColumn.Caption & " LIKE '%" & Replace(Description, "'", "''") & "%' AND "
             End If
 
             If Condition.Length > 0 Then

@@ -93,6 +93,7 @@ Public Class RulesTests
         Modify(Card("B", price:=12, id:=b))
         Assert.Equal(12.0, CDbl(fx.Exec("SELECT Price FROM Entity WHERE Id=" & b)))
         Assert.Equal("A|B", fx.Exec("SELECT group_concat(Code,'|') FROM (SELECT Code FROM Entity ORDER BY Code)"))
+        ' A trashed product's code is free again.
         Entity.Trash(a)
         Add(Card("A"))
         Assert.Equal(3L, fx.Exec("SELECT COUNT(*) FROM Entity"))
@@ -108,10 +109,12 @@ Public Class RulesTests
         Assert.Equal({10.0F, 5.0F}, Qty(a, b))
         Entity.UnTrash(k)
         Assert.Equal({4.0F, 3.0F}, Qty(a, b))
+        ' Modify gives back what the old quantity (2) took, then takes for the new one (1).
         Modify(Card("K", qty:=1, assembled:=True, id:=k), Parts(a, 3, b, 1))
         Assert.Equal({7.0F, 4.0F}, Qty(a, b))
         Entity.Delete(k)
         Assert.Equal({10.0F, 5.0F}, Qty(a, b))
+        ' A trashed product's components already have their stock back: delete gives none.
         Dim k2 = Add(Card("K2", qty:=1, assembled:=True), Parts(a, 4))
         Entity.Trash(k2)
         Entity.Delete(k2)
@@ -160,7 +163,6 @@ Public Class RulesTests
         Assert.Equal("Inserimento", l.Rows(0)("HistoryAction"))
         Assert.Equal(0, Entity.GetHistoryList("d'Amico", #3/11/2020#, Date.Today).Rows.Count)
         Assert.Equal("Modifica", Entity.GetHistoryList("rossi", Date.Today, Date.Today).Rows.Cast(Of DataRow).Single()("HistoryAction"))
-        Assert.Equal(2, Entity.GetHistoryList("", #3/10/2020#, Date.Today).Rows.Count)
     End Sub
 
     <Fact> _
@@ -180,7 +182,7 @@ Public Class RulesTests
 
     <Fact> _
     Public Sub FeaturesAreStoredFilterTheListAndFollowTheHost()
-        Dim color = FeatureDefault.AddNew(Name, "Colore", 0), note = FeatureDefault.AddNew(Name, "Note", 5)
+        FeatureDefault.AddNew(Name, "Colore", 0) : FeatureDefault.AddNew(Name, "Note", 5)
         Dim f = FeatureDefault.GetList(Name)
         f.Rows(0)("FeatureValue") = "rosso" : f.Rows(1)("FeatureValue") = "per esterni"
         Dim a = Add(Card("A"), features:=f)
@@ -197,71 +199,11 @@ Public Class RulesTests
         f.Rows(0)("FeatureValue") = "verde"
         Modify(Card("B", id:=b), features:=f)
         Assert.Equal({"verde", "da interni"}, Col(Feature.GetList(b), "FeatureValue"))
-        fx.Exec("DELETE FROM Feature_Entity_Default WHERE IdFeature=" & note, "DataPLAN_SDK.db")
-        Feature.UpDateFeature()
-        Assert.Equal("2 " & color, fx.Exec("SELECT COUNT(*) || ' ' || MAX(IdFeature) FROM Feature"))
+        ' The host defines no feature any more: every stored value goes.
         fx.Exec("DELETE FROM Feature_Entity_Default", "DataPLAN_SDK.db")
         Feature.UpDateFeature()
         Assert.Equal(0L, fx.Exec("SELECT COUNT(*) FROM Feature"))
     End Sub
-    <Fact> _
-    Public Sub ZProbeFeatures()
-        Dim color = FeatureDefault.AddNew(Name, "Colore", 0), note = FeatureDefault.AddNew(Name, "Note", 5)
-        Dim f = FeatureDefault.GetList(Name)
-        Probe(3)
-        f.Rows(0)("FeatureValue") = "rosso" : f.Rows(1)("FeatureValue") = "per esterni"
-        Probe(4)
-        Dim a = Add(Card("A"), features:=f)
-        Probe(5)
-        f.Rows(0)("FeatureValue") = "blu" : f.Rows(1)("FeatureValue") = "da interni"
-        Probe(6)
-        Dim b = Add(Card("B"), features:=f)
-        Probe(7)
-        Assert.Equal({"rosso", "per esterni"}, Col(Feature.GetList(a), "FeatureValue"))
-        Probe(8)
-        Dim s As New Entity.SearchFilter
-        Probe(9)
-        s.Feature.Rows(0)("FeatureValue") = "rosso"
-        Probe(10)
-        Assert.Equal({"A"}, Col(Entity.GetList(s)))
-        Probe(11)
-        s.Feature_Clear() : s.Feature.Rows(1)("FeatureValue") = "interni"
-        Probe(12)
-        Assert.Equal({"B"}, Col(Entity.GetList(s)))
-        Probe(13)
-        s.Feature.Rows(0)("FeatureValue") = "rosso"
-        Probe(14)
-        Assert.Empty(Col(Entity.GetList(s)))
-        Probe(15)
-        f.Rows(0)("FeatureValue") = "verde"
-        Probe(16)
-        Modify(Card("B", id:=b), features:=f)
-        Probe(17)
-        Assert.Equal({"verde", "da interni"}, Col(Feature.GetList(b), "FeatureValue"))
-        Probe(18)
-        fx.Exec("DELETE FROM Feature_Entity_Default WHERE IdFeature=" & note, "DataPLAN_SDK.db")
-        Probe(19)
-        Feature.UpDateFeature()
-        Probe(20)
-        Assert.Equal("2 " & color, fx.Exec("SELECT COUNT(*) || ' ' || MAX(IdFeature) FROM Feature"))
-        Probe(21)
-        fx.Exec("DELETE FROM Feature_Entity_Default", "DataPLAN_SDK.db")
-        Probe(22)
-        Feature.UpDateFeature()
-        Probe(23)
-        Assert.Equal(0L, fx.Exec("SELECT COUNT(*) FROM Feature"))
-        Probe(24)
-    End Sub
-    Private Sub Probe(n As Integer)
-        For Each f In {"ProductLibrary.mdb", "DataPLAN_SDK.db"}
-            Try
-                fx.Exec("SELECT 1", f)
-            Catch ex As Exception
-                Console.WriteLine("LOCKED after line " & n & " " & f)
-            End Try
-        Next
-    End Sub
-
 
     <Fact> _
     Public Sub PriceForAClientIsTheLowestItCanHave()

@@ -180,7 +180,7 @@ Public Class frmCategoryForEntity
         ' KeyPreview is True, so Escape closes the form even when a list or the search grid has
         ' focus.
         If e.KeyCode = Keys.Escape Then
-            Me.Dispose()
+            Me.Close()
         End If
     End Sub
 

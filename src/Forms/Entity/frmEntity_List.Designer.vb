@@ -42,54 +42,40 @@ Partial Class frmEntity_List
         CType(Me.picPhoto, System.ComponentModel.ISupportInitialize).BeginInit()
         CType(Me.dgv, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.SuspendLayout()
-        '
         'pnlTop
-        '
         Me.pnlTop.BackColor = System.Drawing.Color.White
         Me.pnlTop.Controls.AddRange(New System.Windows.Forms.Control() {Me.PictureBox1, Me.lblCode, Me.txtCode, Me.lblDescription, Me.txtDescription, Me.cmbClient, Me.cmbCategory, Me.btnSearch, Me.btnClear})
         Me.pnlTop.Dock = System.Windows.Forms.DockStyle.Top
         Me.pnlTop.Name = "pnlTop"
         Me.pnlTop.Size = New System.Drawing.Size(880, 68)
         Me.pnlTop.TabIndex = 0
-        '
         'PictureBox1
-        '
         Me.PictureBox1.Image = Global.ProductLibrary.My.Resources.Resources.list_32
         Me.PictureBox1.Location = New System.Drawing.Point(12, 12)
         Me.PictureBox1.Name = "PictureBox1"
         Me.PictureBox1.Size = New System.Drawing.Size(32, 32)
         Me.PictureBox1.TabStop = False
-        '
         'lblCode
-        '
         Me.lblCode.AutoSize = True
         Me.lblCode.Location = New System.Drawing.Point(56, 12)
         Me.lblCode.Name = "lblCode"
         Me.lblCode.Text = "Codice:"
-        '
         'txtCode
-        '
         Me.txtCode.Location = New System.Drawing.Point(130, 9)
         Me.txtCode.Name = "txtCode"
         Me.txtCode.Size = New System.Drawing.Size(160, 20)
         Me.txtCode.TabIndex = 1
-        '
         'lblDescription
-        '
         Me.lblDescription.AutoSize = True
         Me.lblDescription.Location = New System.Drawing.Point(56, 40)
         Me.lblDescription.Name = "lblDescription"
         Me.lblDescription.Text = "Descrizione:"
-        '
         'txtDescription
-        '
         Me.txtDescription.Location = New System.Drawing.Point(130, 37)
         Me.txtDescription.Name = "txtDescription"
         Me.txtDescription.Size = New System.Drawing.Size(160, 20)
         Me.txtDescription.TabIndex = 2
-        '
         'cmbClient
-        '
         Me.cmbClient.BtnPadding = New System.Windows.Forms.Padding(0)
         Me.cmbClient.BtnText = "Cliente:"
         Me.cmbClient.BtnTextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -98,9 +84,7 @@ Partial Class frmEntity_List
         Me.cmbClient.Name = "cmbClient"
         Me.cmbClient.Size = New System.Drawing.Size(320, 21)
         Me.cmbClient.TabIndex = 3
-        '
         'cmbCategory
-        '
         Me.cmbCategory.BtnPadding = New System.Windows.Forms.Padding(0)
         Me.cmbCategory.BtnText = "Categoria:"
         Me.cmbCategory.BtnTextAlign = System.Drawing.ContentAlignment.MiddleLeft
@@ -109,9 +93,7 @@ Partial Class frmEntity_List
         Me.cmbCategory.Name = "cmbCategory"
         Me.cmbCategory.Size = New System.Drawing.Size(320, 21)
         Me.cmbCategory.TabIndex = 4
-        '
         'btnSearch
-        '
         Me.btnSearch.Image = Global.ProductLibrary.My.Resources.Resources.search
         Me.btnSearch.Location = New System.Drawing.Point(650, 7)
         Me.btnSearch.Name = "btnSearch"
@@ -119,9 +101,7 @@ Partial Class frmEntity_List
         Me.btnSearch.TabIndex = 5
         Me.btnSearch.Text = "Cerca"
         Me.btnSearch.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        '
         'btnClear
-        '
         Me.btnClear.Image = Global.ProductLibrary.My.Resources.Resources.Cancel
         Me.btnClear.Location = New System.Drawing.Point(650, 35)
         Me.btnClear.Name = "btnClear"
@@ -129,9 +109,7 @@ Partial Class frmEntity_List
         Me.btnClear.TabIndex = 6
         Me.btnClear.Text = "Azzera filtri"
         Me.btnClear.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        '
         'pnlRight
-        '
         Me.pnlRight.Controls.Add(Me.btnSheet)
         Me.pnlRight.Controls.Add(Me.btnPhoto)
         Me.pnlRight.Controls.Add(Me.picPhoto)
@@ -140,9 +118,7 @@ Partial Class frmEntity_List
         Me.pnlRight.Padding = New System.Windows.Forms.Padding(4)
         Me.pnlRight.Size = New System.Drawing.Size(220, 400)
         Me.pnlRight.TabIndex = 2
-        '
         'picPhoto
-        '
         Me.picPhoto.BackColor = System.Drawing.Color.White
         Me.picPhoto.BorderStyle = System.Windows.Forms.BorderStyle.FixedSingle
         Me.picPhoto.Dock = System.Windows.Forms.DockStyle.Top
@@ -150,9 +126,7 @@ Partial Class frmEntity_List
         Me.picPhoto.Size = New System.Drawing.Size(212, 212)
         Me.picPhoto.SizeMode = System.Windows.Forms.PictureBoxSizeMode.Zoom
         Me.picPhoto.TabStop = False
-        '
         'btnPhoto
-        '
         Me.btnPhoto.Dock = System.Windows.Forms.DockStyle.Top
         Me.btnPhoto.Image = Global.ProductLibrary.My.Resources.Resources.objects
         Me.btnPhoto.Name = "btnPhoto"
@@ -160,9 +134,7 @@ Partial Class frmEntity_List
         Me.btnPhoto.TabIndex = 0
         Me.btnPhoto.Text = "Apri foto"
         Me.btnPhoto.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        '
         'btnSheet
-        '
         Me.btnSheet.Dock = System.Windows.Forms.DockStyle.Top
         Me.btnSheet.Image = Global.ProductLibrary.My.Resources.Resources.Document
         Me.btnSheet.Name = "btnSheet"
@@ -170,9 +142,7 @@ Partial Class frmEntity_List
         Me.btnSheet.TabIndex = 1
         Me.btnSheet.Text = "Apri scheda"
         Me.btnSheet.TextImageRelation = System.Windows.Forms.TextImageRelation.ImageBeforeText
-        '
         'dgv
-        '
         Me.dgv.AllowUserToAddRows = False
         Me.dgv.AllowUserToDeleteRows = False
         Me.dgv.AutoGenerateColumns = False
@@ -185,39 +155,29 @@ Partial Class frmEntity_List
         Me.dgv.RowHeadersVisible = False
         Me.dgv.SelectionMode = System.Windows.Forms.DataGridViewSelectionMode.FullRowSelect
         Me.dgv.TabIndex = 1
-        '
         'colImage
-        '
         Me.colImage.DataPropertyName = "Image"
         Me.colImage.HeaderText = ""
         Me.colImage.Name = "colImage"
         Me.colImage.Width = 28
-        '
         'colCode
-        '
         Me.colCode.DataPropertyName = "Code"
         Me.colCode.HeaderText = "Codice"
         Me.colCode.Name = "colCode"
         Me.colCode.Width = 140
-        '
         'colInfo
-        '
         Me.colInfo.AutoSizeMode = System.Windows.Forms.DataGridViewAutoSizeColumnMode.Fill
         Me.colInfo.DataPropertyName = "Info"
         Me.colInfo.HeaderText = "Informazioni"
         Me.colInfo.Name = "colInfo"
-        '
         'colTotal
-        '
         Me.colTotal.DataPropertyName = "Total"
         Me.colTotal.DefaultCellStyle.Alignment = System.Windows.Forms.DataGridViewContentAlignment.MiddleRight
         Me.colTotal.DefaultCellStyle.Format = "N2"
         Me.colTotal.HeaderText = "Prezzo €"
         Me.colTotal.Name = "colTotal"
         Me.colTotal.Width = 100
-        '
         'frmEntity_List
-        '
         Me.AcceptButton = Me.btnSearch
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.ClientSize = New System.Drawing.Size(880, 520)
