@@ -66,6 +66,16 @@ Namespace DataPLAN_SDK.Forms
 
     Public Class frmBase
         Inherits Form
+
+        ' A modal form that disposes itself while shown (Escape, save) would leave its owner
+        ' disabled under Mono: it is closed instead, which ends ShowDialog as the host's forms expect.
+        Protected Overrides Sub Dispose(ByVal disposing As Boolean)
+            If disposing AndAlso Modal AndAlso Visible Then
+                Close()
+                Return
+            End If
+            MyBase.Dispose(disposing)
+        End Sub
     End Class
 
 End Namespace

@@ -124,16 +124,15 @@ Namespace Rules
 End Namespace
 
 Namespace Controls
-    ' A link button (Btn* properties) beside a combo of the people, shown by NameComplete.
+    ' A caption (Btn* properties) beside a combo of the people, shown by NameComplete.
     Public Class ComboPeople
         Inherits UserControl
 
         Public Event SelectedIndexChanged(e As EventArgs)
         Private WithEvents cmb As New ComboBox With {.Dock = DockStyle.Fill, .DropDownStyle = ComboBoxStyle.DropDownList}
-        Private ReadOnly btn As New Button With {.Dock = DockStyle.Left, .FlatStyle = FlatStyle.Flat, .Width = 60}
+        Private ReadOnly btn As New Label With {.Dock = DockStyle.Left, .Width = 60}
 
         Public Sub New()
-            btn.FlatAppearance.BorderSize = 0
             Controls.Add(cmb)
             Controls.Add(btn)
             Height = cmb.Height
@@ -184,7 +183,7 @@ Namespace Controls
                 Return cmb.SelectedValue
             End Get
             Set(value As Object)
-                If value Is Nothing Then cmb.SelectedIndex = -1 Else cmb.SelectedValue = value
+                If value Is Nothing Then cmb.SelectedIndex = -1 Else cmb.SelectedValue = CInt(value)
             End Set
         End Property
 

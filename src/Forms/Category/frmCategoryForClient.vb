@@ -45,7 +45,7 @@ Public Class frmCategoryForClient
         If e.KeyCode = Keys.Escape Then
             ' Escape reaches this handler even when a list has focus, because KeyPreview is set on
             ' the form.
-            Me.Close()
+            Me.Dispose()
         End If
     End Sub
 

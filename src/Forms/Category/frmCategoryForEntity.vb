@@ -180,7 +180,7 @@ Public Class frmCategoryForEntity
         ' KeyPreview is True, so Escape closes the form even when a list or the search grid has
         ' focus.
         If e.KeyCode = Keys.Escape Then
-            Me.Close()
+            Me.Dispose()
         End If
     End Sub
 

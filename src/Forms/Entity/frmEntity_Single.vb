@@ -218,15 +218,15 @@ Public Class frmEntity_Single
 
             If chkIsAssembled.Checked Then
 
-                lvDetails_Fill()
-                cmbDetailsCode_Fill()
-
                 ' Parent is Nothing while the tab is removed. Index 1 puts the tab back right
                 ' after the main data tab.
                 If IsNothing(TabPageDetails.Parent) Then
                     TabControl.TabPages.Insert(1, TabPageDetails)
                     TabControl.SelectedTab = TabPageDetails
                 End If
+
+                lvDetails_Fill()
+                cmbDetailsCode_Fill()
 
             Else
 
