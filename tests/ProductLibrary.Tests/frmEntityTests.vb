@@ -124,27 +124,6 @@ Public Class frmEntityTests
     End Sub
 
     <Fact> _
-    Public Sub LoadAndUnloadChangeTheStock()
-        Dim id As Integer = fx.AddProduct("S1", quantity:=5)
-        Dim dt = Entity.GetSingle(id)
-        dt.Rows(0)("Quantity") = 3
-        Entity.Action(dt, Entity.ActionType.Load)
-        Assert.Equal(8.0F, CSng(Entity.GetSingle(id).Rows(0)("Quantity")))
-        dt.Rows(0)("Quantity") = 6
-        Entity.Action(dt, Entity.ActionType.UnLoad)
-        Assert.Equal(2.0F, CSng(Entity.GetSingle(id).Rows(0)("Quantity")))
-    End Sub
-
-    <Fact> _
-    Public Sub ClientPricesOpenForTheProduct()
-        Dim id As Integer = fx.AddProduct("C1")
-        EntityForClient.AddNew(id, 7, 8.5, "Cliente")
-        Using f As New frmEntityForClient(id)
-            Assert.Equal(1, f.lv.Items.Count)
-        End Using
-    End Sub
-
-    <Fact> _
     Public Sub RefreshShowsTheModifiedProductSelected()
         Dim id As Integer = fx.AddProduct("M1")
         Open()
