@@ -1,8 +1,5 @@
 ' Stand-in for the host SDK's data access (the real one drives Jet, which can't be had here): the
 ' same calls, run on the archive file as a SQLite database through Mono.Data.Sqlite.
-Imports Mono.Data.Sqlite
-Imports System.Globalization
-Imports System.Linq
 
 Namespace DataPLAN_SDK.Rules
 

@@ -1,6 +1,5 @@
 ' Stand-in for the host SDK's rules (the real host can't be had here): settings the start sets,
 ' the signed-in user and permissions, and the host services the library calls.
-Imports Mono.Data.Sqlite
 
 Namespace DataPLAN_SDK.Rules
 
