@@ -105,12 +105,6 @@ Public Class frmEntity
         Return SelectedId()
     End Function
 
-    ' The dialogs that dispose themselves (Escape, save) leave this form disabled under Mono.
-    Private Sub DialogClosed(ByVal id As Integer)
-        Me.Enabled = True
-        Grid_Fill(id)
-    End Sub
-
     Private Sub lv_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles lv.DoubleClick
         If m_DoubleClickModify Then btnModify.PerformClick() Else btnOK_Click(btnOK, EventArgs.Empty)
     End Sub
@@ -140,7 +134,7 @@ Public Class frmEntity
     Private Sub btnNew_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnNew.Click
         Try
             Rules.Entity.ShowEntity(0)
-            DialogClosed(SelectedIdOrZero())
+            Grid_Fill(SelectedIdOrZero())
         Catch ex As Exception
             xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)
         End Try
@@ -150,7 +144,7 @@ Public Class frmEntity
         Try
             Dim selected As Integer = SelectedId()
             Rules.Entity.ShowEntity(selected)
-            DialogClosed(selected)
+            Grid_Fill(selected)
         Catch ex As Exception
             xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)
         End Try
@@ -209,7 +203,7 @@ Public Class frmEntity
             Using frm As New frmEntityForClient(selected)
                 frm.ShowDialog(Me)
             End Using
-            DialogClosed(selected)
+            Grid_Fill(selected)
         Catch ex As Exception
             xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)
         End Try
@@ -221,7 +215,7 @@ Public Class frmEntity
             Using frm As New Forms.frmProductAction(action)
                 frm.ShowDialog(Me)
             End Using
-            DialogClosed(SelectedIdOrZero())
+            Grid_Fill(SelectedIdOrZero())
         Catch ex As Exception
             xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)
         End Try
