@@ -26,11 +26,13 @@ Public Class ArchiveFixture
         End Using
     End Function
 
-    ''' <summary>Empties the archive's tables.</summary>
+    ''' <summary>Empties the archive's tables and the host's feature definitions.</summary>
     Public Sub Reset()
         For Each t In {"Entity", "Entity_History", "Entity_Details", "Entity_Supplier", "EntityForClient", "Category", "CategoryForClient", "CategoryForEntity", "Feature"}
             Exec("DELETE FROM " & t)
         Next
+        DataPLAN_SDK.Rules.Common.Feature_Entity_Default.GetList("ProductLibrary")
+        Exec("DELETE FROM Feature_Entity_Default", "DataPLAN_SDK.db")
     End Sub
 
     '''<summary>Adds a product through the rules, with one supplier; returns its id.</summary>

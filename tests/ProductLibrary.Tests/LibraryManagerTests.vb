@@ -98,7 +98,6 @@ Public Class LibraryManagerTests
         ProductLibrary.Rules.Feature.AddNew(id, 999, "vecchio", Nothing)
         mgr.UpDateFeature()
         Assert.Equal("rosso", fx.Exec("SELECT group_concat(FeatureValue) FROM Feature WHERE FeatureValue<>''"))
-        fx.Exec("DELETE FROM Feature_Entity_Default", "DataPLAN_SDK.db")
     End Sub
 
 End Class

@@ -14,8 +14,6 @@ Public Class RulesTests
     Public Sub New(ByVal fixture As ArchiveFixture)
         fx = fixture
         fx.Reset()
-        FeatureDefault.GetList(Name)
-        fx.Exec("DELETE FROM Feature_Entity_Default", "DataPLAN_SDK.db")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose

@@ -14,14 +14,11 @@ Public Class frmEntityTests
     Public Sub New(ByVal fixture As ArchiveFixture)
         fx = fixture
         fx.Reset()
-        FeatureDefault.GetList("ProductLibrary")
-        fx.Exec("DELETE FROM Feature_Entity_Default", "DataPLAN_SDK.db")
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Dialog.Answer = Nothing
         If frm IsNot Nothing Then frm.Dispose()
-        fx.Exec("DELETE FROM Feature_Entity_Default", "DataPLAN_SDK.db")
     End Sub
 
     Private Function Open(Optional ByVal manage As Boolean = True) As frmEntity
