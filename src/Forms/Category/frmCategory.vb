@@ -95,23 +95,12 @@ Public Class frmCategory
         End Try
     End Sub
 
-    Private Sub btnClient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClient.Click
+    ' Opens the selected category's clients or products.
+    Private Sub btnClient_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnClient.Click, btnEntity.Click
         Try
             Dim row As CategoryRow = Me.SelectedRow()
             If row Is Nothing Then Exit Sub
-            Dim frm As New frmCategoryForClient(row.Id)
-            frm.ShowDialog()
-            frm = Nothing
-        Catch ex As Exception
-            MessageBox.Dialog.Show(ex)
-        End Try
-    End Sub
-
-    Private Sub btnEntity_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnEntity.Click
-        Try
-            Dim row As CategoryRow = Me.SelectedRow()
-            If row Is Nothing Then Exit Sub
-            Dim frm As New frmCategoryForEntity(row.Id)
+            Dim frm As Form = If(sender Is Me.btnClient, CType(New frmCategoryForClient(row.Id), Form), New frmCategoryForEntity(row.Id))
             frm.ShowDialog()
             frm = Nothing
         Catch ex As Exception
