@@ -242,6 +242,7 @@ Public Class frmEntity
         Private tsSearch As New DataPLAN_SDK.Controls.ToolStrip
         Friend WithEvents btnSearch As New System.Windows.Forms.ToolStripButton("Cerca", My.Resources.search)
         Friend WithEvents btnClear As New System.Windows.Forms.ToolStripButton("Pulisci", My.Resources.Cancel)
+        Private m_Texts() As Control
 
         Public Sub New()
             Dim pnlFields As New System.Windows.Forms.Panel
@@ -267,7 +268,8 @@ Public Class frmEntity
             Controls.Add(GV_Feature)
             Controls.Add(pnlFields)
             Controls.Add(tsSearch)
-            For Each txt As Control In New Control() {txtCode, txtDescription, txtQuantityFrom, txtQuantityTo, txtPriceFrom, txtPriceTo}
+            m_Texts = New Control() {txtCode, txtDescription, txtQuantityFrom, txtQuantityTo, txtPriceFrom, txtPriceTo}
+            For Each txt As Control In m_Texts
                 AddHandler txt.KeyDown, AddressOf txt_KeyDown
             Next
             Filter = New Rules.Entity.SearchFilter
@@ -330,7 +332,7 @@ Public Class frmEntity
         End Sub
 
         Private Sub btnClear_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles btnClear.Click
-            For Each txt As Control In New Control() {txtCode, txtDescription, txtQuantityFrom, txtQuantityTo, txtPriceFrom, txtPriceTo}
+            For Each txt As Control In m_Texts
                 txt.Text = String.Empty
             Next
             If cmbAssembled.Enabled Then cmbAssembled.SelectedIndex = 0
