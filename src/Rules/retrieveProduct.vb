@@ -284,7 +284,7 @@ Namespace Rules
                 End If
 
                 Dim EntityDetailsData As New Entity_DetailsDataTable
-                Dim Condition() As String = New String() {"WHERE ", EntityDetailsData.IdColumn.Caption, " = ", CStr(IdEntity), " AND ", EntityDetailsData.IdDetailColumn.Caption, "=", CStr(IdDetails)}
+                Dim Condition() As String = New String() {"WHERE ", EntityDetailsData.TableName, ".", EntityDetailsData.IdColumn.Caption, " = ", CStr(IdEntity), " AND ", EntityDetailsData.IdDetailColumn.Caption, "=", CStr(IdDetails)}
                 GetSingle = GetList(String.Concat(Condition), CommandConnection)
                 If GenerateTransaction Then CommandConnection.Transaction.Commit()
             Catch ex As Exception

@@ -183,7 +183,8 @@ Namespace Controls
                 Return cmb.SelectedValue
             End Get
             Set(value As Object)
-                If value Is Nothing Then cmb.SelectedIndex = -1 Else cmb.SelectedValue = CInt(value)
+                ' -1 twice: on a bound combo Mono moves the first -1 from a later entry to entry 0.
+                If value Is Nothing Then cmb.SelectedIndex = -1 : cmb.SelectedIndex = -1 Else cmb.SelectedValue = CInt(value)
             End Set
         End Property
 

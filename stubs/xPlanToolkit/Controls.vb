@@ -131,6 +131,8 @@ Namespace xPlanToolkit.Windows.ControlUtility
                     Return
                 End If
             Next
+            ' Set twice: on a bound combo Mono moves the first -1 from a later entry to entry 0.
+            combo.SelectedIndex = -1
             combo.SelectedIndex = -1
         End Sub
     End Class

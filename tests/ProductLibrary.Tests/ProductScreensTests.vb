@@ -128,6 +128,8 @@ Public Class ProductScreensTests
         Assert.Equal(2, combo.cmb.Items.Count)
         combo.SelectedValue = b
         Assert.Equal({CObj(CInt(b)), "Prodotto B1"}, {combo.SelectedValue, CObj(combo.SelectedName)})
+        combo.SelectedValue = b + 99
+        Assert.Null(combo.SelectedValue)
         combo.SelectedName = "Prodotto A1"
         Assert.Equal(CInt(a), CInt(combo.SelectedValue))
         combo.InsertRowEmpty = True

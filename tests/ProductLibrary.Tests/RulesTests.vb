@@ -103,6 +103,8 @@ Public Class RulesTests
         Dim k = Add(Card("K", qty:=2, assembled:=True), Parts(a, 3, b, 1))
         Assert.Equal({4.0F, 3.0F}, Qty(a, b))
         Assert.Equal(11.0, Entity.GetSingle(k).Rows(0)("Price"))
+        Assert.Equal(3.0F, CSng(Entity_Details.GetSingle(k, a).Rows(0)("Quantity")))
+        Assert.Empty(Entity_Details.GetSingle(k, k).Rows)
         Entity.Trash(k)
         Assert.Equal({10.0F, 5.0F}, Qty(a, b))
         Entity.UnTrash(k)

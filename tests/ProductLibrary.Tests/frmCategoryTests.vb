@@ -123,6 +123,8 @@ Public Class frmCategoryTests
 
             combo.SelectedValue = idB
             Assert.Equal("Rivenditori", combo.SelectedName)
+            combo.SelectedValue = idB + 99
+            Assert.Null(combo.SelectedValue)
             combo.SelectedName = "Grossisti"
             Assert.Equal(idA, CLng(combo.SelectedValue))
 

@@ -93,11 +93,14 @@ Public Class frmEntityListTests
         Dim grid = Function() frm.dgv.Rows.Cast(Of DataGridViewRow).Select(Function(r) Describe(r.Cells(frm.colCode.Index).Value, r.Cells(frm.colInfo.Index).Value, r.Cells(frm.colTotal.Index).Value)).OrderBy(Function(s) s).ToArray()
         Assert.Equal(A100.Concat(B200).ToArray(), grid())
         frm.txtCode.Text = "B" : frm.txtDescription.Text = "ottone"
-        frm.cmbClient.SelectedValue = 6 : frm.cmbCategory.SelectedValue = 2
+        frm.cmbClient.SelectedValue = 6 : frm.cmbCategory.SelectedValue = 1
         frm.btnSearch.PerformClick()
-        Assert.Equal(B200, grid())
+        Assert.Equal(B200.Where(Function(s) Not s.Contains("Categoria")).ToArray(), grid())
         Assert.Null(frm.picPhoto.Image)
+        ' One click clears both combos, each on its second entry.
         frm.btnClear.PerformClick()
+        Assert.Equal({Nothing, Nothing}, {frm.cmbClient.SelectedValue, frm.cmbCategory.SelectedValue})
+        Assert.Equal(A100.Concat(B200).ToArray(), grid())
         frm.txtCode.Text = "A100" : frm.cmbClient.SelectedValue = 5
         frm.btnSearch.PerformClick()
         Assert.Equal(A100, grid())

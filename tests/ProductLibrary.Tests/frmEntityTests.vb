@@ -58,13 +58,21 @@ Public Class frmEntityTests
         fx.AddProduct("G1")
         fx.Exec("UPDATE Feature SET FeatureValue = 'Rosso' WHERE Id = " & red)
         Open()
+        frm.frmSearch.cmbSupplier.SelectedValue = 1
+        ' The value is typed in the feature grid, and Cerca clicked while the cell is still edited.
+        Dim grid = CType(frm.frmSearch.GV_Feature.Controls(0), DataGridView)
+        grid.CurrentCell = grid.Rows(0).Cells(1)
+        grid.BeginEdit(True)
+        grid.EditingControl.Text = "Rosso"
+        frm.frmSearch.btnSearch.PerformClick()
+        Assert.Equal({"R1"}, Codes())
         frm.frmSearch.cmbSupplier.SelectedValue = 2
         frm.frmSearch.btnSearch.PerformClick()
         Assert.Empty(Codes())
-        frm.frmSearch.cmbSupplier.SelectedValue = 1
-        frm.frmSearch.Filter.Feature.Rows(0)("FeatureValue") = "Rosso"
-        frm.frmSearch.btnSearch.PerformClick()
-        Assert.Equal({"R1"}, Codes())
+        ' One click on Pulisci clears every field, the second supplier of the list among them.
+        frm.frmSearch.btnClear.PerformClick()
+        Assert.Null(frm.frmSearch.cmbSupplier.SelectedValue)
+        Assert.Equal({"G1", "R1"}, Codes())
     End Sub
 
     <Fact> _

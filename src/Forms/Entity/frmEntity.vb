@@ -308,8 +308,9 @@ Public Class frmEntity
             GV_Feature.Features = m_Filter.Feature
         End Sub
 
-        ' Copies the fields into the filter (the feature grid edits Filter.Feature itself).
+        ' Copies the fields into the filter; the feature grid's Features ends its edit first.
         Friend Sub ReadFilter()
+            m_Filter.Feature = GV_Feature.Features
             m_Filter.Code = txtCode.Text
             m_Filter.Description = txtDescription.Text
             m_Filter.QuantityFrom = txtQuantityFrom.Text
