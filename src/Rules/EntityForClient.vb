@@ -4,6 +4,7 @@ Namespace Rules
 ''' </summary>
 Public Module EntityForClient
 
+#Region "INSERT"
     Friend Sub AddNew(ByVal IdEntity As Integer, ByVal IdClient As Integer, ByVal Price As Double, ByVal PeopleName As String, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing)
         DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Save)
         Dim Local As Boolean = False
@@ -28,7 +29,8 @@ Public Module EntityForClient
             If Local Then CommandConnection.Connection.Close()
         End Try
     End Sub
-
+#End Region
+#Region "UPDATE"
     ''' <summary>
     ''' The row must exist: Rows(0) throws otherwise and nothing is written.
     ''' </summary>
@@ -52,10 +54,11 @@ Public Module EntityForClient
             If Local Then CommandConnection.Connection.Close()
         End Try
     End Sub
-
+#End Region
+#Region "DELETE"
     Friend Sub Delete(ByVal IdEntity As Integer, ByVal IdClient As Integer, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing)
         Dim DT As New Data.Product.EntityForClientDataTable
-        Delete(" WHERE " & DT.IdColumn.Caption & " = " & IdEntity & " AND " & DT.IdClientColumn.Caption & " = " & IdClient, CommandConnection)
+        Delete(" WHERE " & DT.IdColumn.Caption & " = @p0 AND " & DT.IdClientColumn.Caption & " = @p1", CommandConnection, IdEntity, IdClient)
     End Sub
 
     ''' <summary>
@@ -63,11 +66,11 @@ Public Module EntityForClient
     ''' </summary>
     Friend Sub DeleteFromClient(ByVal IdClient As Long, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing)
         Dim DT As New Data.Product.EntityForClientDataTable
-        Delete(" WHERE " & DT.IdClientColumn.Caption & " = " & IdClient, CommandConnection)
+        Delete(" WHERE " & DT.IdClientColumn.Caption & " = @p0", CommandConnection, IdClient)
     End Sub
 
-    ' Condition is built from typed numeric ids only.
-    Private Sub Delete(ByVal Condition As String, ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection)
+    ' Condition names Values as @p0, @p1, ... in their order.
+    Private Sub Delete(ByVal Condition As String, ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection, ByVal ParamArray Values() As Object)
         DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Save)
         Dim Local As Boolean = False
         Try
@@ -75,7 +78,7 @@ Public Module EntityForClient
                 Local = True
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
             End If
-            DataPLAN_SDK.Rules.DataAccess.cmdDelete(New Data.Product.EntityForClientDataTable().TableName, Condition, CommandConnection)
+            Setting.Archive.NewCommand(CommandConnection, "DELETE FROM " & New Data.Product.EntityForClientDataTable().TableName & Condition, Values).ExecuteNonQuery()
             If Local Then CommandConnection.Transaction.Commit()
         Catch ex As Exception
             If Local Then CommandConnection.Transaction.Rollback()
@@ -84,16 +87,17 @@ Public Module EntityForClient
             If Local Then CommandConnection.Connection.Close()
         End Try
     End Sub
-
+#End Region
+#Region "SELECT"
     ''' <summary>
     ''' Zero for either id lists all of them.
     ''' </summary>
     Public Function GetList(ByVal IdEntity As Long, ByVal IdClient As Long) As Data.Product.EntityForClientDataTable
         Dim DT As New Data.Product.EntityForClientDataTable
         Dim Condition As String = " WHERE 1=1"
-        If IdEntity > 0 Then Condition &= " AND " & DT.IdColumn.Caption & "=" & IdEntity
-        If IdClient > 0 Then Condition &= " AND " & DT.IdClientColumn.Caption & "=" & IdClient
-        Return GetList(Condition, Nothing)
+        If IdEntity > 0 Then Condition &= " AND " & DT.IdColumn.Caption & "=@p0"
+        If IdClient > 0 Then Condition &= " AND " & DT.IdClientColumn.Caption & "=@p1"
+        Return GetList(Condition, Nothing, IdEntity, IdClient)
     End Function
 
     ''' <summary>
@@ -101,7 +105,7 @@ Public Module EntityForClient
     ''' </summary>
     Public Function GetSingle(ByVal IdEntity As Integer, ByVal IdClient As Integer, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing) As Data.Product.EntityForClientDataTable
         Dim DT As New Data.Product.EntityForClientDataTable
-        Return GetList(" WHERE " & DT.IdColumn.Caption & "=" & IdEntity & " AND " & DT.IdClientColumn.Caption & "=" & IdClient, CommandConnection)
+        Return GetList(" WHERE " & DT.IdColumn.Caption & "=@p0 AND " & DT.IdClientColumn.Caption & "=@p1", CommandConnection, IdEntity, IdClient)
     End Function
 
     ''' <summary>
@@ -113,8 +117,8 @@ Public Module EntityForClient
         Return CDbl(DT.Rows(0).Item(DT.PriceColumn))
     End Function
 
-    ' Condition is built from typed numeric ids only.
-    Private Function GetList(ByVal Condition As String, ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection) As Data.Product.EntityForClientDataTable
+    ' Condition names Values as @p0, @p1, ... in their order.
+    Private Function GetList(ByVal Condition As String, ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection, ByVal ParamArray Values() As Object) As Data.Product.EntityForClientDataTable
         DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Read)
         Dim Local As Boolean = False
         Try
@@ -123,7 +127,10 @@ Public Module EntityForClient
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
             End If
             Dim DT As New Data.Product.EntityForClientDataTable
-            GetList = DataPLAN_SDK.Rules.DataAccess.cmdSelect(DT, "SELECT * FROM " & DT.TableName & Condition & " ORDER BY " & DT.PeopleNameColumn.Caption, CommandConnection)
+            Using Cmd As System.Data.IDbCommand = Setting.Archive.NewCommand(CommandConnection, "SELECT * FROM " & DT.TableName & Condition & " ORDER BY " & DT.PeopleNameColumn.Caption, Values), Reader As System.Data.IDataReader = Cmd.ExecuteReader()
+                DT.Load(Reader)
+            End Using
+            GetList = DT
             If Local Then CommandConnection.Transaction.Commit()
         Catch ex As Exception
             If Local Then CommandConnection.Transaction.Rollback()
@@ -132,6 +139,6 @@ Public Module EntityForClient
             If Local Then CommandConnection.Connection.Close()
         End Try
     End Function
-
+#End Region
 End Module
 End Namespace

@@ -1,6 +1,7 @@
 Namespace Rules
 Partial Public Module Entity
 
+#Region "History"
     ' The name the host's permission checks take for this library's products (History among them).
     Friend ReadOnly Entity_Security As String = Setting.Common.EntityName
 
@@ -41,6 +42,6 @@ Partial Public Module Entity
         End Try
 
     End Sub
-
+#End Region
 End Module
 End Namespace

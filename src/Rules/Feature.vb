@@ -4,6 +4,7 @@ Namespace Rules
 ''' </summary>
 Public Module Feature
 
+#Region "SELECT"
     ''' <summary>
     ''' The host's feature definitions for this library, each with the product's stored value when
     ''' it has one. The definitions live in the host's own database, so no connection of ours goes
@@ -18,7 +19,9 @@ Public Module Feature
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
             End If
             Dim DT As New Data.Product.FeatureDataTable
-            DT = DataPLAN_SDK.Rules.DataAccess.cmdSelect(DT, "SELECT * FROM " & DT.TableName & " WHERE " & DT.IdColumn.Caption & "=" & IdEntity, CommandConnection)
+            Using Cmd As System.Data.IDbCommand = Setting.Archive.NewCommand(CommandConnection, "SELECT * FROM " & DT.TableName & " WHERE " & DT.IdColumn.Caption & "=@p0", IdEntity), Reader As System.Data.IDataReader = Cmd.ExecuteReader()
+                DT.Load(Reader)
+            End Using
             Dim DTD As DataPLAN_SDK.Data.Common.Feature_Entity_DefaultDataTable = DataPLAN_SDK.Rules.Common.Feature_Entity_Default.GetList(Setting.Common.EntityName, Nothing)
             For Each DR As DataPLAN_SDK.Data.Common.Feature_Entity_DefaultRow In DTD.Rows
                 For Each DR_F As Data.Product.FeatureRow In DT.Rows
@@ -34,7 +37,8 @@ Public Module Feature
             If Local Then CommandConnection.Connection.Close()
         End Try
     End Function
-
+#End Region
+#Region "INSERT"
     Friend Sub AddNew(ByVal IdEntity As Long, ByVal IdFeature As String, ByVal FeatureValue As String, Optional ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing)
         DataPLAN_SDK.Rules.Security.Common.HavePermission(Setting.Common.EntityName, DataPLAN_SDK.Rules.Security.Common.PermitionType.Save)
         Dim Local As Boolean = False
@@ -58,7 +62,8 @@ Public Module Feature
             If Local Then CommandConnection.Connection.Close()
         End Try
     End Sub
-
+#End Region
+#Region "DELETE"
     ''' <summary>
     ''' Removes every stored feature value of the product.
     ''' </summary>
@@ -71,7 +76,7 @@ Public Module Feature
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
             End If
             Dim DT As New Data.Product.FeatureDataTable
-            DataPLAN_SDK.Rules.DataAccess.cmdDelete(DT.TableName, " WHERE " & DT.IdColumn.Caption & " = " & IdEntity, CommandConnection)
+            Setting.Archive.NewCommand(CommandConnection, "DELETE FROM " & DT.TableName & " WHERE " & DT.IdColumn.Caption & " = @p0", IdEntity).ExecuteNonQuery()
             If Local Then CommandConnection.Transaction.Commit()
         Catch ex As Exception
             If Local Then CommandConnection.Transaction.Rollback()
@@ -80,7 +85,8 @@ Public Module Feature
             If Local Then CommandConnection.Connection.Close()
         End Try
     End Sub
-
+#End Region
+#Region "UPDATE"
     ''' <summary>
     ''' Drops the stored values of every feature the host no longer defines for this library (all
     ''' of them when it defines none). The host's ids go in as parameters.
@@ -115,6 +121,6 @@ Public Module Feature
             If Local Then CommandConnection.Connection.Close()
         End Try
     End Sub
-
+#End Region
 End Module
 End Namespace

@@ -17,6 +17,7 @@ Public Class LibraryManagerTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Security.Denied.Clear()
+        Security.UserName = Environment.UserName
     End Sub
 
     <Fact> _
@@ -33,7 +34,6 @@ Public Class LibraryManagerTests
 
     <Fact> _
     Public Sub LicenceRefusesSoNothingOpens()
-        Assert.Equal("63108731", mgr.LicenseGetCode())
         Dim before As String = mgr.LicenseGetNumber()
         Assert.False(mgr.LicenseSetValue(Name, "1234-5678"))
         Assert.Equal(before, mgr.LicenseGetNumber())

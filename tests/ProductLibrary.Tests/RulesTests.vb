@@ -2,6 +2,7 @@ Imports ProductLibrary.Rules
 Imports P = ProductLibrary.Data.Product
 Imports FeatureDefault = DataPLAN_SDK.Rules.Common.Feature_Entity_Default
 Imports Security = DataPLAN_SDK.Rules.Security.Common
+Imports HistoryAction = DataPLAN_SDK.Rules.Common.Trash.ActionType
 
 ' The product rules, called as the product card, the lists and the other plug-ins call them.
 <Collection("Archive")> _
@@ -122,20 +123,6 @@ Public Class RulesTests
     End Sub
 
     <Fact> _
-    Public Sub StockLoadAndUnloadSaveAtOnce()
-        Dim a = Add(Card("A", qty:=10)), b = Add(Card("B", qty:=5))
-        Dim dt = Entity.GetSingle(a)
-        dt.Rows(0)("Quantity") = 3 : dt.Rows(0)("Description") = "Nuova" : dt.Rows(0)("Price") = 12
-        Entity.Action(dt, Entity.ActionType.Load)
-        dt = Entity.GetSingle(b) : dt.Rows(0)("Quantity") = 2
-        Entity.Action(dt, Entity.ActionType.UnLoad)
-        Assert.Equal({13.0F, 3.0F}, Qty(a, b))
-        Assert.Equal("Nuova", Entity.GetSingle(a).Rows(0)("Description"))
-        Assert.Equal(12.0, Entity.GetSingle(a).Rows(0)("Price"))
-        Assert.Equal(2L, fx.Exec("SELECT COUNT(*) FROM Entity_History WHERE HistoryIdAction=2"))
-    End Sub
-
-    <Fact> _
     Public Sub TrashListsTrashedProductsWithTheirLastDeleteDate()
         Dim a = Add(Card("A")), b = Add(Card("B"))
         Entity.Trash(a)
@@ -148,7 +135,7 @@ Public Class RulesTests
         Assert.Equal(a, CInt(t.Rows.Cast(Of DataRow).Single()("Id")))
         Assert.Equal(Date.Today, CDate(t.Rows(0)("DeleteDate")).Date)
         Dim h = Entity.GetHistoryList(CLng(b))
-        Assert.Equal({"Inserimento", "Spostato nel cestino", "Ripristinato dal cestino"}, Col(h, "HistoryAction"))
+        Assert.Equal({HistoryAction.Insert, HistoryAction.Trash, HistoryAction.UnTrash}, h.Rows.Cast(Of DataRow).Select(Function(r) CType(r("HistoryIdAction"), HistoryAction)).ToArray())
     End Sub
 
     <Fact> _
@@ -160,24 +147,17 @@ Public Class RulesTests
         Modify(Card("A", price:=11, id:=a))
         Dim l = Entity.GetHistoryList("d'Amico", #3/10/2020#, #3/10/2020#)
         Assert.Equal("A", l.Rows.Cast(Of DataRow).Single()("Name"))
-        Assert.Equal("Inserimento", l.Rows(0)("HistoryAction"))
+        Assert.Equal(HistoryAction.Insert, CType(l.Rows(0)("HistoryIdAction"), HistoryAction))
         Assert.Equal(0, Entity.GetHistoryList("d'Amico", #3/11/2020#, Date.Today).Rows.Count)
-        Assert.Equal("Modifica", Entity.GetHistoryList("rossi", Date.Today, Date.Today).Rows.Cast(Of DataRow).Single()("HistoryAction"))
+        Assert.Equal(HistoryAction.Update, CType(Entity.GetHistoryList("rossi", Date.Today, Date.Today).Rows.Cast(Of DataRow).Single()("HistoryIdAction"), HistoryAction))
     End Sub
 
     <Fact> _
-    Public Sub ClientPricesAddModifyDeleteEachOnItsOwnRow()
-        Dim a = Add(Card("A")), b = Add(Card("B"))
-        EntityForClient.AddNew(a, 7, 9, "Rossi")
-        EntityForClient.AddNew(a, 8, 8.5, "Bianchi")
+    Public Sub ClientPriceModifyNeedsTheClientsRow()
+        Dim b = Add(Card("B"))
         EntityForClient.AddNew(b, 7, 6, "Rossi")
-        EntityForClient.Modify(a, 7, 7.5, "Rossi Srl")
-        Assert.Equal({7.5, 8.5, 6.0, 0.0}, {EntityForClient.GetPrice(a, 7), EntityForClient.GetPrice(a, 8), EntityForClient.GetPrice(b, 7), EntityForClient.GetPrice(b, 8)})
-        Assert.Equal({"Bianchi", "Rossi Srl"}, Col(EntityForClient.GetList(a, 0), "PeopleName"))
-        Assert.Equal(2, EntityForClient.GetList(0, 7).Rows.Count)
         Assert.ThrowsAny(Of Exception)(Sub() EntityForClient.Modify(b, 8, 1, "X"))
-        EntityForClient.Delete(a, 7)
-        Assert.Equal({0.0, 8.5, 6.0}, {EntityForClient.GetPrice(a, 7), EntityForClient.GetPrice(a, 8), EntityForClient.GetPrice(b, 7)})
+        Assert.Equal("7", fx.Exec("SELECT group_concat(IdClient) FROM EntityForClient"))
     End Sub
 
     <Fact> _

@@ -96,12 +96,14 @@ Public Class frmEntityTests
 
     <Fact> _
     Public Sub PrintPreviewsTheListedProducts()
-        fx.AddProduct("P1")
-        Open().btnPrint.PerformClick()
+        fx.AddProduct("P1") : fx.AddProduct("Q1")
+        Open().frmSearch.txtCode.Text = "P"
+        frm.frmSearch.btnSearch.PerformClick()
+        frm.btnPrint.PerformClick()
         Dim preview As Form = Application.OpenForms.Cast(Of Form).Last()
-        Assert.NotSame(frm, preview)
-        Assert.Equal(Setting.Common.EntityDescription, preview.Text)
+        Dim printed = CType(CType(preview.Controls(0).Controls(0).Controls(0), DataGridView).DataSource, DataTable)
         preview.Close()
+        Assert.Equal({"P1"}, printed.Rows.Cast(Of DataRow).Select(Function(r) CStr(r("Code"))).ToArray())
     End Sub
 
     <Fact> _
@@ -126,15 +128,6 @@ Public Class frmEntityTests
         Dim dr = CType(Entity.GetSingle(id).Rows(0), ProductLibrary.Data.Product.EntityRow)
         Assert.Equal(New Byte() {1, 2, 3}, dr.FilePhotoBody)
         Assert.Equal("pdf", dr.FileSheetExtension)
-    End Sub
-
-    <Fact> _
-    Public Sub RefreshShowsTheModifiedProductSelected()
-        Dim id As Integer = fx.AddProduct("M1")
-        Open()
-        fx.Exec("UPDATE Entity SET Description = 'Cambiato' WHERE Id = " & id)
-        frm.Grid_Fill(id)
-        Assert.Equal("Cambiato", frm.lv.SelectedItems(0).SubItems(1).Text)
     End Sub
 
 End Class

@@ -51,7 +51,7 @@ Public Class frmCategory
 #Region "Form"
     Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles Me.KeyDown
         If e.KeyCode = Windows.Forms.Keys.Escape Then
-            Me.Close()
+            Me.Dispose()
         End If
     End Sub
 #End Region

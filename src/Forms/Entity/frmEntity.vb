@@ -48,7 +48,7 @@ Public Class frmEntity
     End Sub
 
     Private Sub frm_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles MyBase.KeyDown
-        If e.KeyCode = Keys.Escape Then Me.Close()
+        If e.KeyCode = Keys.Escape Then Me.Dispose()
     End Sub
 
     Private Sub SetButtons()

@@ -73,15 +73,15 @@ Public Class frmEntity_List
     End Function
 
     ' Writes the file to the temp folder with its own extension and opens it with its program.
-    Friend Function OpenFile(ByVal name As String, ByVal body() As Byte, ByVal extension As String) As String
+    Private Sub OpenFile(ByVal name As String, ByVal body() As Byte, ByVal extension As String)
         Try
-            OpenFile = IO.Path.Combine(IO.Path.GetTempPath(), name & "." & extension.TrimStart("."c))
-            IO.File.WriteAllBytes(OpenFile, body)
-            Process.Start(OpenFile)
+            Dim file As String = IO.Path.Combine(IO.Path.GetTempPath(), name & "." & extension.TrimStart("."c))
+            IO.File.WriteAllBytes(file, body)
+            Process.Start(file)
         Catch ex As Exception
             xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)
         End Try
-    End Function
+    End Sub
 #End Region
 
 End Class

@@ -20,6 +20,23 @@ Namespace Rules.Setting
                 Return "Provider=Microsoft.Jet.OLEDB.4.0; Data Source=" & IO.Path.Combine(IO.Path.Combine(DataPLAN_SDK.Rules.Archives.ArchivePath, DataPLAN_SDK.Rules.Setting.SettingArchive.ArchiveCurrent), Common.EntityName) & ".mdb;Jet OLEDB:Database Password=" & ArchivePassword
             End Get
         End Property
+
+        ''' <summary>
+        ''' A command on the caller's connection and transaction, with Values as parameters @p0,
+        ''' @p1, ... in their order.
+        ''' </summary>
+        Friend Function NewCommand(ByVal CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection, ByVal CommandText As String, ByVal ParamArray Values() As Object) As System.Data.IDbCommand
+            Dim Cmd As System.Data.IDbCommand = CommandConnection.Connection.CreateCommand()
+            Cmd.Transaction = CommandConnection.Transaction
+            Cmd.CommandText = CommandText
+            For Each Value As Object In Values
+                Dim P As System.Data.IDbDataParameter = Cmd.CreateParameter()
+                P.ParameterName = "@p" & Cmd.Parameters.Count
+                P.Value = Value
+                Cmd.Parameters.Add(P)
+            Next
+            Return Cmd
+        End Function
     End Module
 
     Friend Module Settings
