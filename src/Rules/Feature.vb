@@ -100,19 +100,14 @@ Public Module Feature
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
             End If
             Dim DT As New Data.Product.FeatureDataTable
-            Dim Cmd As System.Data.IDbCommand = CommandConnection.Connection.CreateCommand()
-            Cmd.Transaction = CommandConnection.Transaction
-            Dim Names As New List(Of String)
+            Dim Ids As New List(Of Object), Names As New List(Of String)
             For Each DR As DataPLAN_SDK.Data.Common.Feature_Entity_DefaultRow In DataPLAN_SDK.Rules.Common.Feature_Entity_Default.GetList(Setting.Common.EntityName, Nothing).Rows
-                Dim P As System.Data.IDbDataParameter = Cmd.CreateParameter()
-                P.ParameterName = "@p" & Names.Count
-                P.Value = CStr(DR.IdFeature)
-                Cmd.Parameters.Add(P)
-                Names.Add(P.ParameterName)
+                Names.Add("@p" & Ids.Count)
+                Ids.Add(CStr(DR.IdFeature))
             Next
-            Cmd.CommandText = "DELETE FROM " & DT.TableName
-            If Names.Count > 0 Then Cmd.CommandText &= " WHERE " & DT.IdFeatureColumn.Caption & " NOT IN (" & String.Join(",", Names) & ")"
-            Cmd.ExecuteNonQuery()
+            Dim CommandText As String = "DELETE FROM " & DT.TableName
+            If Ids.Count > 0 Then CommandText &= " WHERE " & DT.IdFeatureColumn.Caption & " NOT IN (" & String.Join(",", Names) & ")"
+            Setting.Archive.NewCommand(CommandConnection, CommandText, Ids.ToArray()).ExecuteNonQuery()
             If Local Then CommandConnection.Transaction.Commit()
         Catch ex As Exception
             If Local Then CommandConnection.Transaction.Rollback()
