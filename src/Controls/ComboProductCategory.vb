@@ -146,6 +146,7 @@ Namespace Controls
                     cmb_Fill()
                     xPlanToolkit.Windows.ControlUtility.ComboBox.FindByValue(Me.cmb, CStr(frm.Id))
                 End If
+                frm.Dispose()
                 frm = Nothing
             Catch ex As Exception
                 xPlanToolkit.Windows.Form.MessageBox.Dialog.Show(ex)

@@ -78,6 +78,7 @@ Public Class TabPageOptions
         Dim frmCategory As New Forms.Category.frmCategory
         ' Modal, so the tab waits here until the category dialog is closed.
         frmCategory.ShowDialog()
+        frmCategory.Dispose()
         frmCategory = Nothing
     End Sub
     'MOD 23/05/2013 TS-NONE

@@ -111,7 +111,7 @@ Public Class frmProductAction
                     Case 0
                         drFind(0)(m_DT.QuantityColumn) = txtProductQuantity.Value
                         drFind(0)(m_DT.DescriptionColumn) = txtProductDescription.Text
-                        drFind(0)(m_DT.PriceColumn) = dr.Price
+                        drFind(0)(m_DT.PriceColumn) = txtProductPrice.Value
                         drFind(0)(m_DT.IvaColumn) = cmbProductIVA.SelectedItem
                     Case 1
                         ' Adds the entered quantity to the quantity already in the row.
@@ -147,6 +147,7 @@ Public Class frmProductAction
                 txtProductCode_Validated(txtProductCode, EventArgs.Empty)
             End If
 
+            frm.Dispose()
             frm = Nothing
         Catch ex As Exception
             MessageBox.Dialog.Show(ex)
@@ -274,7 +275,7 @@ Public Class frmProductAction
             ' values must be written after it, not before.
             txtProductCode_Validated(txtProductCode, EventArgs.Empty)
             txtProductDescription.Text = lv.SelectedItems(0).SubItems(1).Text
-            txtProductQuantity.Value = lv.SelectedItems(0).SubItems(2).Text
+            txtProductQuantity.Value = lv.SelectedItems(0).SubItems(3).Text
 
             txtProductQuantity.Focus()
         End If
@@ -322,6 +323,7 @@ Public Class frmProductAction
 #End Region
 
     Private Sub SetDetailsEmpty()
+        m_Id_Details = 0
         txtProductCode.Text = String.Empty
         txtProductDescription.Text = String.Empty
         txtProductQuantity.Value = 1

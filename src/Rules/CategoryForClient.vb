@@ -45,6 +45,7 @@ Namespace Rules
     Friend Function [AddNew](ByVal IdCategory As Integer, _
                                      ByVal IdClient As Integer, _
                                      Optional ByVal CommandConnection As CommandConnection = Nothing) As Long
+      HavePermission(EntityName, PermitionType.Modify)
       Dim isLocalTransaction As Boolean = False
       Try
         If IsNothing(CommandConnection) Then

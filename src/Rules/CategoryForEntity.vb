@@ -261,7 +261,7 @@ Public Module CategoryForEntity
 
         Catch ex As Exception
             If myMustClose Then CommandConnection.Transaction.Rollback()
-            Return 100
+            Throw ex
         Finally
             If myMustClose Then CommandConnection.Connection.Close()
         End Try

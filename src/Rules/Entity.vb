@@ -1023,7 +1023,7 @@ Partial Public Module Entity
 
         DataPLAN_SDK.Rules.Security.HavePermission( _
           Setting.Common.EntityName, _
-          DataPLAN_SDK.Rules.Security.Common.PermitionType.Read)
+          DataPLAN_SDK.Rules.Security.Common.PermitionType.Save)
 
 
         Dim CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = _
@@ -1184,6 +1184,7 @@ Partial Public Module Entity
     Friend Function ShowEntity(Optional ByVal id As Integer = 0) As System.Windows.Forms.DialogResult
         Dim _windows As New Forms.Entity.frmEntity_Single(id)
         ShowEntity = _windows.ShowDialog
+        _windows.Dispose()
         _windows = Nothing
     End Function
 

@@ -12,8 +12,8 @@ Public Module RelationShip
         Try
 
             If IsNothing(CommandConnection) Then
-                local = True
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
+                local = True
             End If
 
             Dim TableHelp As New DataPLAN_SDK.Data.Common.RelationShipDataTable()
@@ -55,8 +55,8 @@ Public Module RelationShip
         Try
 
             If IsNothing(CommandConnection) Then
-                local = True
                 CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Setting.Archive.StringConnection)
+                local = True
             End If
 
             Dim TableHelp As New DataPLAN_SDK.Data.Common.RelationShipDataTable()

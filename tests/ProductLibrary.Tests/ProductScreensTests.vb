@@ -1,6 +1,7 @@
 Imports ProductLibrary.Forms
 Imports ProductLibrary.Forms.Entity
 Imports Dialog = xPlanToolkit.Windows.Form.MessageBox.Dialog
+Imports Choose = xPlanToolkit.Windows.Form.MultiChooseDialog.Dialog
 Imports ActionType = ProductLibrary.Rules.Entity.ActionType
 
 ' The product card, client prices, stock load/unload and the product combo, driven through their own controls.
@@ -24,6 +25,7 @@ Public Class ProductScreensTests
 
     Public Sub Dispose() Implements IDisposable.Dispose
         Dialog.Answer = Nothing
+        Choose.Answer = Nothing
         For Each f In shown
             f.Dispose()
         Next
@@ -109,6 +111,17 @@ Public Class ProductScreensTests
         Dim frm = Show(New frmProductAction(ActionType.Load))
         AddLine(frm, "A", "3") : AddLine(frm, "B", "2")
         Assert.Equal(2, frm.lv.Items.Count)
+        ' A clicked row comes back for editing; "Sostituisci" keeps the typed price. Add again with
+        ' the emptied fields only shows an error.
+        frm.lv.Items(0).Selected = True
+        GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.lv, {EventArgs.Empty})
+        Assert.Equal("3", frm.txtProductQuantity.Value)
+        frm.txtProductPrice.Value = "12"
+        Choose.Answer = Function(d) 0
+        frm.btnProductAdd.PerformClick()
+        frm.btnProductAdd.PerformClick()
+        Assert.Single(errors) : errors.Clear()
+        Assert.Equal({"Prodotto A", FormatNumber(12, 2), "3"}, {frm.lv.Items(0).SubItems(1).Text, frm.lv.Items(0).SubItems(2).Text, frm.lv.Items(0).SubItems(3).Text})
         Assert.Equal(5.0, CDbl(fx.Exec("SELECT Quantity FROM Entity WHERE Id = " & a)))
         frm.btnSave.PerformClick()
         Assert.Equal({8.0, 7.0}, {CDbl(fx.Exec("SELECT Quantity FROM Entity WHERE Id = " & a)), CDbl(fx.Exec("SELECT Quantity FROM Entity WHERE Id = " & b))})

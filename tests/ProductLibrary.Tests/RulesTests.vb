@@ -18,6 +18,7 @@ Public Class RulesTests
     End Sub
 
     Public Sub Dispose() Implements IDisposable.Dispose
+        Security.Denied.Clear()
         Security.UserName = Environment.UserName
     End Sub
 
@@ -201,6 +202,18 @@ Public Class RulesTests
         Assert.Equal(5.0, Entity.GetPrice(a, 3, 1))
         Assert.Equal(4.0, Entity.GetPrice(a, 4, 6))
         Assert.Equal(-1.0, Entity.GetPrice(a + 99, 0, 1))
+        Assert.Throws(Of FormatException)(Sub() CategoryForEntity.GetPrice("x", 3))
+    End Sub
+
+    <Fact> _
+    Public Sub WritesNeedModifyOrSavePermission()
+        Dim a = Add(Card("A", qty:=5))
+        Security.Denied.Add(New KeyValuePair(Of String, Security.PermitionType)(Name, Security.PermitionType.Modify))
+        Assert.Throws(Of UnauthorizedAccessException)(Sub() CategoryForClient.AddNew(1, 3))
+        Security.Denied.Add(New KeyValuePair(Of String, Security.PermitionType)(Name, Security.PermitionType.Save))
+        Assert.Throws(Of UnauthorizedAccessException)(Sub() Entity.Action(Card("A", qty:=2, id:=a), Entity.ActionType.Load))
+        Assert.Equal({5.0F}, Qty(a))
+        Assert.Equal(0L, fx.Exec("SELECT COUNT(*) FROM CategoryForClient"))
     End Sub
 
     <Fact> _

@@ -112,7 +112,7 @@ Public Class frmEntity_Single
             txtStockMaximal.Value = DR.StockMaximal
             xPlanToolkit.Windows.ControlUtility.ComboBox.FindByText(cmbIVA, DR.Iva)
 
-            If Not IsDBNull(DR.Price) Then
+            If Not DR.IsPriceNull Then
                 txtPrice.Value = DR.Price
             End If
             txtPriceByQuantity.Value = DR.PriceByQuantity
@@ -289,6 +289,7 @@ Public Class frmEntity_Single
 
             End If
 
+            frm.Dispose()
             frm = Nothing
 
         Catch ex As Exception
