@@ -201,6 +201,9 @@ Public Class frmProductAction
             Catch ex As Exception
                 MessageBox.Dialog.Show(ex)
             End Try
+        Else
+            ' A code box left empty leaves no product chosen.
+            m_Id_Details = 0
         End If
     End Sub
 

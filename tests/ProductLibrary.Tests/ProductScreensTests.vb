@@ -112,7 +112,7 @@ Public Class ProductScreensTests
         AddLine(frm, "A", "3") : AddLine(frm, "B", "2")
         Assert.Equal(2, frm.lv.Items.Count)
         ' A clicked row comes back for editing; "Sostituisci" keeps the typed price. Add again with
-        ' the emptied fields only shows an error.
+        ' the emptied fields, or with code and description cleared by hand, only shows an error.
         frm.lv.Items(0).Selected = True
         GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.lv, {EventArgs.Empty})
         Assert.Equal("3", frm.txtProductQuantity.Value)
@@ -120,7 +120,10 @@ Public Class ProductScreensTests
         Choose.Answer = Function(d) 0
         frm.btnProductAdd.PerformClick()
         frm.btnProductAdd.PerformClick()
-        Assert.Single(errors) : errors.Clear()
+        frm.txtProductCode.Text = "A" : frm.ValidateChildren()
+        frm.txtProductCode.Text = "" : frm.txtProductDescription.Text = "" : frm.ValidateChildren()
+        frm.btnProductAdd.PerformClick()
+        Assert.Equal(2, errors.Count) : errors.Clear()
         Assert.Equal({"Prodotto A", FormatNumber(12, 2), "3"}, {frm.lv.Items(0).SubItems(1).Text, frm.lv.Items(0).SubItems(2).Text, frm.lv.Items(0).SubItems(3).Text})
         Assert.Equal(5.0, CDbl(fx.Exec("SELECT Quantity FROM Entity WHERE Id = " & a)))
         frm.btnSave.PerformClick()
