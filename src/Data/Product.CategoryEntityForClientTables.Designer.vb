@@ -3,37 +3,13 @@ Option Explicit On
 
 Namespace Data
 Partial Public Class Product
-    Inherits Global.System.Data.DataSet
     
-    Partial Public Class CategoryForClientDataTable
-        Inherits Global.System.Data.DataTable
-        Implements Global.System.Collections.IEnumerable
+    Partial Public Class CategoryDataTable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property CategoryColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property DiscountColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnCategory
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property ClientNameColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnClientName
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property AddressColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnAddress
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property PIVAColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnPIVA
+                Return Me.columnDiscount
             End Get
         End Property
         
@@ -46,37 +22,37 @@ Partial Public Class Product
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As CategoryForClientRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As CategoryRow
             Get
-                Return CType(Me.Rows(index),CategoryForClientRow)
+                Return CType(Me.Rows(index),CategoryRow)
             End Get
         End Property
         
-        Public Event CategoryForClientRowChanging As CategoryForClientRowChangeEventHandler
+        Public Event CategoryRowChanging As CategoryRowChangeEventHandler
         
-        Public Event CategoryForClientRowChanged As CategoryForClientRowChangeEventHandler
+        Public Event CategoryRowChanged As CategoryRowChangeEventHandler
         
-        Public Event CategoryForClientRowDeleting As CategoryForClientRowChangeEventHandler
+        Public Event CategoryRowDeleting As CategoryRowChangeEventHandler
         
-        Public Event CategoryForClientRowDeleted As CategoryForClientRowChangeEventHandler
+        Public Event CategoryRowDeleted As CategoryRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Overloads Sub AddCategoryForClientRow(ByVal row As CategoryForClientRow)
+        Public Overloads Sub AddCategoryRow(ByVal row As CategoryRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Overloads Function AddCategoryForClientRow(ByVal IdClient As Integer, ByVal IdCategory As Integer, ByVal Category As String, ByVal ClientName As String, ByVal Address As String, ByVal PIVA As String) As CategoryForClientRow
-            Dim rowCategoryForClientRow As CategoryForClientRow = CType(Me.NewRow,CategoryForClientRow)
-            Dim columnValuesArray() As Object = New Object() {IdClient, IdCategory, Category, ClientName, Address, PIVA}
-            rowCategoryForClientRow.ItemArray = columnValuesArray
-            Me.Rows.Add(rowCategoryForClientRow)
-            Return rowCategoryForClientRow
+        Public Overloads Function AddCategoryRow(ByVal Description As String, ByVal Discount As Single) As CategoryRow
+            Dim rowCategoryRow As CategoryRow = CType(Me.NewRow,CategoryRow)
+            Dim columnValuesArray() As Object = New Object() {Nothing, Description, Discount}
+            rowCategoryRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowCategoryRow)
+            Return rowCategoryRow
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Function FindByIdClientIdCategory(ByVal IdClient As Integer, ByVal IdCategory As Integer) As CategoryForClientRow
-            Return CType(Me.Rows.Find(New Object() {IdClient, IdCategory}),CategoryForClientRow)
+        Public Function FindById(ByVal Id As Long) As CategoryRow
+            Return CType(Me.Rows.Find(New Object() {Id}),CategoryRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -86,94 +62,86 @@ Partial Public Class Product
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As CategoryForClientDataTable = CType(MyBase.Clone,CategoryForClientDataTable)
+            Dim cln As CategoryDataTable = CType(MyBase.Clone,CategoryDataTable)
             cln.InitVars
             Return cln
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New CategoryForClientDataTable
+            Return New CategoryDataTable
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Friend Sub InitVars()
-            Me.columnIdClient = MyBase.Columns("IdClient")
-            Me.columnIdCategory = MyBase.Columns("IdCategory")
-            Me.columnCategory = MyBase.Columns("Category")
-            Me.columnClientName = MyBase.Columns("ClientName")
-            Me.columnAddress = MyBase.Columns("Address")
-            Me.columnPIVA = MyBase.Columns("PIVA")
+            Me.columnId = MyBase.Columns("Id")
+            Me.columnDescription = MyBase.Columns("Description")
+            Me.columnDiscount = MyBase.Columns("Discount")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitClass()
-            Me.columnIdClient = New Global.System.Data.DataColumn("IdClient", GetType(System.Int32), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnIdClient)
-            Me.columnIdCategory = New Global.System.Data.DataColumn("IdCategory", GetType(System.Int32), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnIdCategory)
-            Me.columnCategory = New Global.System.Data.DataColumn("Category", GetType(System.String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnCategory)
-            Me.columnClientName = New Global.System.Data.DataColumn("ClientName", GetType(System.String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnClientName)
-            Me.columnAddress = New Global.System.Data.DataColumn("Address", GetType(System.String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnAddress)
-            Me.columnPIVA = New Global.System.Data.DataColumn("PIVA", GetType(System.String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnPIVA)
-            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnIdClient, Me.columnIdCategory}, true))
-            Me.columnIdClient.AllowDBNull = false
-            Me.columnIdCategory.AllowDBNull = false
+            Me.columnId = New Global.System.Data.DataColumn("Id", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnId)
+            Me.columnDescription = New Global.System.Data.DataColumn("Description", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDescription)
+            Me.columnDiscount = New Global.System.Data.DataColumn("Discount", GetType(Single), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnDiscount)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnId}, true))
+            Me.columnId.AutoIncrement = true
+            Me.columnId.AllowDBNull = false
+            Me.columnId.Unique = true
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Function NewCategoryForClientRow() As CategoryForClientRow
-            Return CType(Me.NewRow,CategoryForClientRow)
+        Public Function NewCategoryRow() As CategoryRow
+            Return CType(Me.NewRow,CategoryRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New CategoryForClientRow(builder)
+            Return New CategoryRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(CategoryForClientRow)
+            Return GetType(CategoryRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.CategoryForClientRowChangedEvent) Is Nothing) Then
-                RaiseEvent CategoryForClientRowChanged(Me, New CategoryForClientRowChangeEvent(CType(e.Row,CategoryForClientRow), e.Action))
+            If (Not (Me.CategoryRowChangedEvent) Is Nothing) Then
+                RaiseEvent CategoryRowChanged(Me, New CategoryRowChangeEvent(CType(e.Row,CategoryRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.CategoryForClientRowChangingEvent) Is Nothing) Then
-                RaiseEvent CategoryForClientRowChanging(Me, New CategoryForClientRowChangeEvent(CType(e.Row,CategoryForClientRow), e.Action))
+            If (Not (Me.CategoryRowChangingEvent) Is Nothing) Then
+                RaiseEvent CategoryRowChanging(Me, New CategoryRowChangeEvent(CType(e.Row,CategoryRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.CategoryForClientRowDeletedEvent) Is Nothing) Then
-                RaiseEvent CategoryForClientRowDeleted(Me, New CategoryForClientRowChangeEvent(CType(e.Row,CategoryForClientRow), e.Action))
+            If (Not (Me.CategoryRowDeletedEvent) Is Nothing) Then
+                RaiseEvent CategoryRowDeleted(Me, New CategoryRowChangeEvent(CType(e.Row,CategoryRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.CategoryForClientRowDeletingEvent) Is Nothing) Then
-                RaiseEvent CategoryForClientRowDeleting(Me, New CategoryForClientRowChangeEvent(CType(e.Row,CategoryForClientRow), e.Action))
+            If (Not (Me.CategoryRowDeletingEvent) Is Nothing) Then
+                RaiseEvent CategoryRowDeleting(Me, New CategoryRowChangeEvent(CType(e.Row,CategoryRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveCategoryForClientRow(ByVal row As CategoryForClientRow)
+        Public Sub RemoveCategoryRow(ByVal row As CategoryRow)
             Me.Rows.Remove(row)
         End Sub
         
@@ -199,7 +167,7 @@ Partial Public Class Product
             type.Attributes.Add(attribute1)
             Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute
             attribute2.Name = "tableTypeName"
-            attribute2.FixedValue = "CategoryForClientDataTable"
+            attribute2.FixedValue = "CategoryDataTable"
             type.Attributes.Add(attribute2)
             type.Particle = sequence
             Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
@@ -249,32 +217,22 @@ Partial Public Class Product
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0"),  _
      Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
-    Public Class EntityForListDataTable
+    Partial Public Class EntityForClientDataTable
         Inherits Global.System.Data.DataTable
         Implements Global.System.Collections.IEnumerable
         
         Private columnId As Global.System.Data.DataColumn
         
-        Private columnCode As Global.System.Data.DataColumn
+        Private columnIdClient As Global.System.Data.DataColumn
         
-        Private columnInfo As Global.System.Data.DataColumn
+        Private columnPeopleName As Global.System.Data.DataColumn
         
-        Private columnTotal As Global.System.Data.DataColumn
-        
-        Private columnFilePhotoBody As Global.System.Data.DataColumn
-        
-        Private columnFilePhotoExtension As Global.System.Data.DataColumn
-        
-        Private columnFileSheetBody As Global.System.Data.DataColumn
-        
-        Private columnFileSheetExtension As Global.System.Data.DataColumn
-        
-        Private columnImage As Global.System.Data.DataColumn
+        Private columnPrice As Global.System.Data.DataColumn
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub New()
             MyBase.New
-            Me.TableName = "EntityForList"
+            Me.TableName = "EntityForClient"
             Me.BeginInit
             Me.InitClass
             Me.EndInit
@@ -311,58 +269,23 @@ Partial Public Class Product
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property CodeColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property IdClientColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnCode
+                Return Me.columnIdClient
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property InfoColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property PeopleNameColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnInfo
+                Return Me.columnPeopleName
             End Get
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property TotalColumn() As Global.System.Data.DataColumn
+        Public ReadOnly Property PriceColumn() As Global.System.Data.DataColumn
             Get
-                Return Me.columnTotal
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property FilePhotoBodyColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnFilePhotoBody
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property FilePhotoExtensionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnFilePhotoExtension
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property FileSheetBodyColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnFileSheetBody
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property FileSheetExtensionColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnFileSheetExtension
-            End Get
-        End Property
-        
-        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public ReadOnly Property ImageColumn() As Global.System.Data.DataColumn
-            Get
-                Return Me.columnImage
+                Return Me.columnPrice
             End Get
         End Property
         
@@ -375,32 +298,37 @@ Partial Public Class Product
         End Property
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Default ReadOnly Property Item(ByVal index As Integer) As EntityForListRow
+        Public Default ReadOnly Property Item(ByVal index As Integer) As EntityForClientRow
             Get
-                Return CType(Me.Rows(index),EntityForListRow)
+                Return CType(Me.Rows(index),EntityForClientRow)
             End Get
         End Property
         
-        Public Event EntityForListRowChanging As EntityForListRowChangeEventHandler
+        Public Event EntityForClientRowChanging As EntityForClientRowChangeEventHandler
         
-        Public Event EntityForListRowChanged As EntityForListRowChangeEventHandler
+        Public Event EntityForClientRowChanged As EntityForClientRowChangeEventHandler
         
-        Public Event EntityForListRowDeleting As EntityForListRowChangeEventHandler
+        Public Event EntityForClientRowDeleting As EntityForClientRowChangeEventHandler
         
-        Public Event EntityForListRowDeleted As EntityForListRowChangeEventHandler
+        Public Event EntityForClientRowDeleted As EntityForClientRowChangeEventHandler
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Overloads Sub AddEntityForListRow(ByVal row As EntityForListRow)
+        Public Overloads Sub AddEntityForClientRow(ByVal row As EntityForClientRow)
             Me.Rows.Add(row)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Overloads Function AddEntityForListRow(ByVal Id As Integer, ByVal Code As String, ByVal Info As String, ByVal Total As Double, ByVal FilePhotoBody() As Byte, ByVal FilePhotoExtension As String, ByVal FileSheetBody() As Byte, ByVal FileSheetExtension As String, ByVal Image() As Byte) As EntityForListRow
-            Dim rowEntityForListRow As EntityForListRow = CType(Me.NewRow,EntityForListRow)
-            Dim columnValuesArray() As Object = New Object() {Id, Code, Info, Total, FilePhotoBody, FilePhotoExtension, FileSheetBody, FileSheetExtension, Image}
-            rowEntityForListRow.ItemArray = columnValuesArray
-            Me.Rows.Add(rowEntityForListRow)
-            Return rowEntityForListRow
+        Public Overloads Function AddEntityForClientRow(ByVal Id As Long, ByVal IdClient As String, ByVal PeopleName As String, ByVal Price As Double) As EntityForClientRow
+            Dim rowEntityForClientRow As EntityForClientRow = CType(Me.NewRow,EntityForClientRow)
+            Dim columnValuesArray() As Object = New Object() {Id, IdClient, PeopleName, Price}
+            rowEntityForClientRow.ItemArray = columnValuesArray
+            Me.Rows.Add(rowEntityForClientRow)
+            Return rowEntityForClientRow
+        End Function
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Function FindByIdIdClient(ByVal Id As Long, ByVal IdClient As String) As EntityForClientRow
+            Return CType(Me.Rows.Find(New Object() {Id, IdClient}),EntityForClientRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
@@ -410,101 +338,90 @@ Partial Public Class Product
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Overrides Function Clone() As Global.System.Data.DataTable
-            Dim cln As EntityForListDataTable = CType(MyBase.Clone,EntityForListDataTable)
+            Dim cln As EntityForClientDataTable = CType(MyBase.Clone,EntityForClientDataTable)
             cln.InitVars
             Return cln
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable
-            Return New EntityForListDataTable
+            Return New EntityForClientDataTable
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Friend Sub InitVars()
             Me.columnId = MyBase.Columns("Id")
-            Me.columnCode = MyBase.Columns("Code")
-            Me.columnInfo = MyBase.Columns("Info")
-            Me.columnTotal = MyBase.Columns("Total")
-            Me.columnFilePhotoBody = MyBase.Columns("FilePhotoBody")
-            Me.columnFilePhotoExtension = MyBase.Columns("FilePhotoExtension")
-            Me.columnFileSheetBody = MyBase.Columns("FileSheetBody")
-            Me.columnFileSheetExtension = MyBase.Columns("FileSheetExtension")
-            Me.columnImage = MyBase.Columns("Image")
+            Me.columnIdClient = MyBase.Columns("IdClient")
+            Me.columnPeopleName = MyBase.Columns("PeopleName")
+            Me.columnPrice = MyBase.Columns("Price")
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Private Sub InitClass()
-            Me.columnId = New Global.System.Data.DataColumn("Id", GetType(System.Int32), Nothing, Global.System.Data.MappingType.Element)
+            Me.columnId = New Global.System.Data.DataColumn("Id", GetType(Long), Nothing, Global.System.Data.MappingType.Element)
             MyBase.Columns.Add(Me.columnId)
-            Me.columnCode = New Global.System.Data.DataColumn("Code", GetType(System.String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnCode)
-            Me.columnInfo = New Global.System.Data.DataColumn("Info", GetType(System.String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnInfo)
-            Me.columnTotal = New Global.System.Data.DataColumn("Total", GetType(System.Double), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnTotal)
-            Me.columnFilePhotoBody = New Global.System.Data.DataColumn("FilePhotoBody", GetType(System.Byte()), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnFilePhotoBody)
-            Me.columnFilePhotoExtension = New Global.System.Data.DataColumn("FilePhotoExtension", GetType(System.String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnFilePhotoExtension)
-            Me.columnFileSheetBody = New Global.System.Data.DataColumn("FileSheetBody", GetType(System.Byte()), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnFileSheetBody)
-            Me.columnFileSheetExtension = New Global.System.Data.DataColumn("FileSheetExtension", GetType(System.String), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnFileSheetExtension)
-            Me.columnImage = New Global.System.Data.DataColumn("Image", GetType(System.Byte()), Nothing, Global.System.Data.MappingType.Element)
-            MyBase.Columns.Add(Me.columnImage)
+            Me.columnIdClient = New Global.System.Data.DataColumn("IdClient", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnIdClient)
+            Me.columnPeopleName = New Global.System.Data.DataColumn("PeopleName", GetType(String), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPeopleName)
+            Me.columnPrice = New Global.System.Data.DataColumn("Price", GetType(Double), Nothing, Global.System.Data.MappingType.Element)
+            MyBase.Columns.Add(Me.columnPrice)
+            Me.Constraints.Add(New Global.System.Data.UniqueConstraint("Constraint1", New Global.System.Data.DataColumn() {Me.columnId, Me.columnIdClient}, true))
             Me.columnId.AllowDBNull = false
+            Me.columnIdClient.AllowDBNull = false
+            Me.columnPeopleName.DefaultValue = CType("",String)
+            Me.columnPrice.DefaultValue = CType(0,Double)
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Function NewEntityForListRow() As EntityForListRow
-            Return CType(Me.NewRow,EntityForListRow)
+        Public Function NewEntityForClientRow() As EntityForClientRow
+            Return CType(Me.NewRow,EntityForClientRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Function NewRowFromBuilder(ByVal builder As Global.System.Data.DataRowBuilder) As Global.System.Data.DataRow
-            Return New EntityForListRow(builder)
+            Return New EntityForClientRow(builder)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Function GetRowType() As Global.System.Type
-            Return GetType(EntityForListRow)
+            Return GetType(EntityForClientRow)
         End Function
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Sub OnRowChanged(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanged(e)
-            If (Not (Me.EntityForListRowChangedEvent) Is Nothing) Then
-                RaiseEvent EntityForListRowChanged(Me, New EntityForListRowChangeEvent(CType(e.Row,EntityForListRow), e.Action))
+            If (Not (Me.EntityForClientRowChangedEvent) Is Nothing) Then
+                RaiseEvent EntityForClientRowChanged(Me, New EntityForClientRowChangeEvent(CType(e.Row,EntityForClientRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Sub OnRowChanging(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowChanging(e)
-            If (Not (Me.EntityForListRowChangingEvent) Is Nothing) Then
-                RaiseEvent EntityForListRowChanging(Me, New EntityForListRowChangeEvent(CType(e.Row,EntityForListRow), e.Action))
+            If (Not (Me.EntityForClientRowChangingEvent) Is Nothing) Then
+                RaiseEvent EntityForClientRowChanging(Me, New EntityForClientRowChangeEvent(CType(e.Row,EntityForClientRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Sub OnRowDeleted(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleted(e)
-            If (Not (Me.EntityForListRowDeletedEvent) Is Nothing) Then
-                RaiseEvent EntityForListRowDeleted(Me, New EntityForListRowChangeEvent(CType(e.Row,EntityForListRow), e.Action))
+            If (Not (Me.EntityForClientRowDeletedEvent) Is Nothing) Then
+                RaiseEvent EntityForClientRowDeleted(Me, New EntityForClientRowChangeEvent(CType(e.Row,EntityForClientRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Sub OnRowDeleting(ByVal e As Global.System.Data.DataRowChangeEventArgs)
             MyBase.OnRowDeleting(e)
-            If (Not (Me.EntityForListRowDeletingEvent) Is Nothing) Then
-                RaiseEvent EntityForListRowDeleting(Me, New EntityForListRowChangeEvent(CType(e.Row,EntityForListRow), e.Action))
+            If (Not (Me.EntityForClientRowDeletingEvent) Is Nothing) Then
+                RaiseEvent EntityForClientRowDeleting(Me, New EntityForClientRowChangeEvent(CType(e.Row,EntityForClientRow), e.Action))
             End If
         End Sub
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
-        Public Sub RemoveEntityForListRow(ByVal row As EntityForListRow)
+        Public Sub RemoveEntityForClientRow(ByVal row As EntityForClientRow)
             Me.Rows.Remove(row)
         End Sub
         
@@ -530,7 +447,7 @@ Partial Public Class Product
             type.Attributes.Add(attribute1)
             Dim attribute2 As Global.System.Xml.Schema.XmlSchemaAttribute = New Global.System.Xml.Schema.XmlSchemaAttribute
             attribute2.Name = "tableTypeName"
-            attribute2.FixedValue = "EntityForListDataTable"
+            attribute2.FixedValue = "EntityForClientDataTable"
             type.Attributes.Add(attribute2)
             type.Particle = sequence
             Dim dsSchema As Global.System.Xml.Schema.XmlSchema = ds.GetSchemaSerializable
@@ -572,6 +489,76 @@ Partial Public Class Product
             xs.Add(dsSchema)
             Return type
         End Function
+    End Class
+    
+    '''<summary>
+    '''Represents the strongly named DataTable class.
+    '''</summary>
+    <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0"),  _
+     Global.System.Serializable(),  _
+     Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema")>  _
+    Partial Public Class CategoryForClientDataTable
+        Inherits Global.System.Data.DataTable
+        Implements Global.System.Collections.IEnumerable
+        
+        Private columnIdClient As Global.System.Data.DataColumn
+        
+        Private columnIdCategory As Global.System.Data.DataColumn
+        
+        Private columnCategory As Global.System.Data.DataColumn
+        
+        Private columnClientName As Global.System.Data.DataColumn
+        
+        Private columnAddress As Global.System.Data.DataColumn
+        
+        Private columnPIVA As Global.System.Data.DataColumn
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public Sub New()
+            MyBase.New
+            Me.TableName = "CategoryForClient"
+            Me.BeginInit
+            Me.InitClass
+            Me.EndInit
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Friend Sub New(ByVal table As Global.System.Data.DataTable)
+            MyBase.New
+            Me.TableName = table.TableName
+            If (table.CaseSensitive <> table.DataSet.CaseSensitive) Then
+                Me.CaseSensitive = table.CaseSensitive
+            End If
+            If (table.Locale.ToString <> table.DataSet.Locale.ToString) Then
+                Me.Locale = table.Locale
+            End If
+            If (table.Namespace <> table.DataSet.Namespace) Then
+                Me.Namespace = table.Namespace
+            End If
+            Me.Prefix = table.Prefix
+            Me.MinimumCapacity = table.MinimumCapacity
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Protected Sub New(ByVal info As Global.System.Runtime.Serialization.SerializationInfo, ByVal context As Global.System.Runtime.Serialization.StreamingContext)
+            MyBase.New(info, context)
+            Me.InitVars
+        End Sub
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property IdClientColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIdClient
+            End Get
+        End Property
+        
+        <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
+        Public ReadOnly Property IdCategoryColumn() As Global.System.Data.DataColumn
+            Get
+                Return Me.columnIdCategory
+            End Get
+        End Property
+        
     End Class
     
 End Class

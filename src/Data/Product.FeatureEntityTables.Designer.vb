@@ -3,11 +3,8 @@ Option Explicit On
 
 Namespace Data
 Partial Public Class Product
-    Inherits Global.System.Data.DataSet
     
     Partial Public Class FeatureDataTable
-        Inherits Global.System.Data.DataTable
-        Implements Global.System.Collections.IEnumerable
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Protected Overrides Function CreateInstance() As Global.System.Data.DataTable

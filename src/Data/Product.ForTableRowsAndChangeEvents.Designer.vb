@@ -3,13 +3,8 @@ Option Explicit On
 
 Namespace Data
 Partial Public Class Product
-    Inherits Global.System.Data.DataSet
     
-    '''<summary>
-    '''Represents strongly named DataRow class.
-    '''</summary>
     Partial Public Class EntityForClientRow
-        Inherits Global.System.Data.DataRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetPeopleNameNull()

@@ -1,6 +1,5 @@
 Namespace Data
 Partial Public Class Product
-    Inherits Global.System.Data.DataSet
     
     <Global.System.CodeDom.Compiler.GeneratedCodeAttribute("System.Data.Design.TypedDataSetGenerator", "2.0.0.0"),  _
      Global.System.Serializable(),  _

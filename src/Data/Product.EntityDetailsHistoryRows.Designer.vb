@@ -3,10 +3,8 @@ Option Explicit On
 
 Namespace Data
 Partial Public Class Product
-    Inherits Global.System.Data.DataSet
     
     Partial Public Class EntityRow
-        Inherits Global.System.Data.DataRow
         
         Private tableEntity As EntityDataTable
         

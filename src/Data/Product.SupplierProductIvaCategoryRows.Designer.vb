@@ -1,9 +1,7 @@
 Namespace Data
 Partial Public Class Product
-    Inherits Global.System.Data.DataSet
     
     Partial Public Class Entity_HistoryRow
-        Inherits Global.System.Data.DataRow
         
         <Global.System.Diagnostics.DebuggerNonUserCodeAttribute()>  _
         Public Sub SetQuantityForPriceByQuantityNull()

@@ -1,6 +1,5 @@
 Namespace Data
 Partial Public Class Product
-    Inherits Global.System.Data.DataSet
     
     <Global.System.Serializable(),  _
      Global.System.Xml.Serialization.XmlSchemaProviderAttribute("GetTypedTableSchema"),  _
