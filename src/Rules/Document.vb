@@ -7,21 +7,17 @@ Public Module Document
         CategoryForClient
     End Enum
 
-    ''' <summary>
-    ''' Labels follow the enum's implicit values 0 to 3, so reordering the enum changes which label
-    ''' each member gets.
-    ''' </summary>
     Public Function GetSubEntityTypeString(ByVal t As SubEntityType) As String
         Select Case t
-            Case 0
+            Case SubEntityType.Entity
                 Return "Prodotto"
-            Case 1
+            Case SubEntityType.EntitySupplier
                 Return "Fornitore associato"
-            Case 2
+            Case SubEntityType.EntityFroCliente
                 Return "Listino per cliente"
-            Case 3
+            Case SubEntityType.CategoryForClient
                 Return "Cliente associato a categoria"
-            ' Any value outside 0 to 3 gets the error label instead of throwing.
+            ' Any value outside the enum gets the error label instead of throwing.
             Case Else
                 Return "Errore!!!"
         End Select

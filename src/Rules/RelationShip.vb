@@ -37,7 +37,7 @@ Public Module RelationShip
             TableHelp = DataPLAN_SDK.Rules.DataAccess.cmdSelect(TableHelp, code, CommandConnection)
             ' Every row gets the same image.
             xPlanToolkit.Common.DataTable.Utility.FillImage(TableHelp, TableHelp.ImageColumn.Caption, My.Resources.misc2)
-            Return CType(TableHelp, DataPLAN_SDK.Data.Common.RelationShipDataTable)
+            Return TableHelp
 
         Catch ex As Exception
             If local Then CommandConnection.Transaction.Rollback()
@@ -78,7 +78,7 @@ Public Module RelationShip
                    "WHERE " & TableEntityForClient.TableName & "." & TableEntityForClient.IdClientColumn.Caption & "=" & CStr(IdClient)
             TableHelp = DataPLAN_SDK.Rules.DataAccess.cmdSelect(TableHelp, code, CommandConnection)
             xPlanToolkit.Common.DataTable.Utility.FillImage(TableHelp, TableHelp.ImageColumn.Caption, My.Resources.misc2)
-            Return CType(TableHelp, DataPLAN_SDK.Data.Common.RelationShipDataTable)
+            Return TableHelp
 
         Catch ex As Exception
             If local Then CommandConnection.Transaction.Rollback()

@@ -94,16 +94,16 @@ Namespace Rules.Setting
             Get
                 Dim CommandConnection As DataPLAN_SDK.Rules.DataAccess.CommandConnection = Nothing
                 Try
-                    Dim vers, versMino, versBuild, versRevision As String
+                    Dim versMajor, versMinor, versBuild, versRevision As String
                     Dim TableSetting As New Data._Settings.SettingsDataTable
                     ' One connection serves all four reads, and GetSetting leaves it open between
                     ' them.
                     CommandConnection = New DataPLAN_SDK.Rules.DataAccess.CommandConnection(Rules.Setting.Archive.StringConnection)
-                    vers = CStr(Settings.GetSetting("VersionMajor", CommandConnection).Rows(0).Item(TableSetting.SettingsValueColumn.Caption))
-                    versMino = CStr(Settings.GetSetting("VersionMinor", CommandConnection).Rows(0).Item(TableSetting.SettingsValueColumn.Caption))
+                    versMajor = CStr(Settings.GetSetting("VersionMajor", CommandConnection).Rows(0).Item(TableSetting.SettingsValueColumn.Caption))
+                    versMinor = CStr(Settings.GetSetting("VersionMinor", CommandConnection).Rows(0).Item(TableSetting.SettingsValueColumn.Caption))
                     versBuild = CStr(Settings.GetSetting("VersionBuild", CommandConnection).Rows(0).Item(TableSetting.SettingsValueColumn.Caption))
                     versRevision = CStr(Settings.GetSetting("VersionRevision", CommandConnection).Rows(0).Item(TableSetting.SettingsValueColumn.Caption))
-                    Return New Version(CInt(vers), CInt(versMino), CInt(versBuild), CInt(versRevision))
+                    Return New Version(CInt(versMajor), CInt(versMinor), CInt(versBuild), CInt(versRevision))
                 Catch ex As Exception
                     Return New Version(0, 0, 0, 0)
                 Finally

@@ -79,7 +79,7 @@ Namespace Rules
         ''' </summary>
         Public Function GetList(ByVal Condition As String, Optional ByVal CommandConnection As CommandConnection = Nothing) As Entity_SupplierDataTable
             Dim GenerateTransaction As Boolean = False
-            Dim Entity As Entity_SupplierRow
+            Dim EntitySupplierRow As Entity_SupplierRow
             Dim Supplier() As PeopleSupplierLibrary.Data.People.EntityRow
             Try
                 If IsNothing(CommandConnection) Then
@@ -88,7 +88,6 @@ Namespace Rules
                 End If
 
                 Dim EntitySupplierData As New Entity_SupplierDataTable
-                Dim EntityData As New EntityDataTable
                 Dim CommandText As String = "SELECT * FROM " & EntitySupplierData.TableName
 
                 If Condition <> "" Then CommandText &= " " & Condition
@@ -96,14 +95,14 @@ Namespace Rules
                 ' All suppliers are loaded once with an empty filter and matched in memory. This
                 ' avoids one query per link row.
                 Dim SupplierData As PeopleSupplierLibrary.Data.People.EntityDataTable = PeopleSupplierLibrary.Rules.Entity.GetList(New PeopleSupplierLibrary.Rules.Entity.SearchFilter(), Nothing)
-                For Each Entity In GetList.Rows
-                    Supplier = SupplierData.Select(SupplierData.IdColumn.Caption & "=" & Entity.IdSupplier)
+                For Each EntitySupplierRow In GetList.Rows
+                    Supplier = SupplierData.Select(SupplierData.IdColumn.Caption & "=" & EntitySupplierRow.IdSupplier)
                     ' A link whose supplier no longer exists gets a placeholder name instead of
                     ' failing, so the row is still listed.
                     If Supplier.Length = 0 Then
-                        Entity.PeopleName = "Non più presente"
+                        EntitySupplierRow.PeopleName = "Non più presente"
                     Else
-                        Entity.PeopleName = CStr(Supplier(0)(SupplierData.NameCompleteColumn))
+                        EntitySupplierRow.PeopleName = CStr(Supplier(0)(SupplierData.NameCompleteColumn))
                     End If
                 Next
                 If GenerateTransaction Then CommandConnection.Transaction.Commit()
@@ -121,7 +120,7 @@ Namespace Rules
         Public Function GetSingle(ByVal IdEntity As Integer, ByVal IdSupplier As Integer, Optional ByVal CommandConnection As CommandConnection = Nothing) As Entity_SupplierDataTable
             Dim GenerateTransaction As Boolean = False
             Dim EntitySupplierData As Entity_SupplierDataTable
-            Dim Condition() As String
+            Dim Condition As String
             Try
                 If IsNothing(CommandConnection) Then
                     GenerateTransaction = True
@@ -131,8 +130,8 @@ Namespace Rules
                 EntitySupplierData = New Entity_SupplierDataTable
                 ' Both keys must match, so the table holds the row for this product and supplier
                 ' pair, or no rows when they are not linked.
-                Condition = New String() {"WHERE ", EntitySupplierData.IdColumn.Caption, " = ", CStr(IdEntity), " AND ", EntitySupplierData.IdSupplierColumn.Caption, "=", CStr(IdSupplier)}
-                GetSingle = GetList(String.Concat(Condition), CommandConnection)
+                Condition = "WHERE " & EntitySupplierData.IdColumn.Caption & " = " & IdEntity & " AND " & EntitySupplierData.IdSupplierColumn.Caption & "=" & IdSupplier
+                GetSingle = GetList(Condition, CommandConnection)
                 If GenerateTransaction Then CommandConnection.Transaction.Commit()
             Catch ex As Exception
                 If GenerateTransaction Then CommandConnection.Transaction.Rollback()
@@ -284,8 +283,8 @@ Namespace Rules
                 End If
 
                 Dim EntityDetailsData As New Entity_DetailsDataTable
-                Dim Condition() As String = New String() {"WHERE ", EntityDetailsData.TableName, ".", EntityDetailsData.IdColumn.Caption, " = ", CStr(IdEntity), " AND ", EntityDetailsData.IdDetailColumn.Caption, "=", CStr(IdDetails)}
-                GetSingle = GetList(String.Concat(Condition), CommandConnection)
+                Dim Condition As String = "WHERE " & EntityDetailsData.TableName & "." & EntityDetailsData.IdColumn.Caption & " = " & IdEntity & " AND " & EntityDetailsData.IdDetailColumn.Caption & "=" & IdDetails
+                GetSingle = GetList(Condition, CommandConnection)
                 If GenerateTransaction Then CommandConnection.Transaction.Commit()
             Catch ex As Exception
                 If GenerateTransaction Then CommandConnection.Transaction.Rollback()
