@@ -34,7 +34,7 @@ Partial Class frmCategoryForClient
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader5 = New System.Windows.Forms.ColumnHeader
-        Me.btnlvCategoryforClient = New System.Windows.Forms.LinkLabel
+        Me.btnlvCategoryForClient = New System.Windows.Forms.LinkLabel
         Me.Label1 = New System.Windows.Forms.Label
         Me.pnlRight = New System.Windows.Forms.Panel
         Me.srcGrid = New DataPLAN_SDK.Controls.SearchGrid.SearchGrid
@@ -115,7 +115,7 @@ Partial Class frmCategoryForClient
         '
         Me.pnlLeft.BackColor = System.Drawing.Color.Transparent
         Me.pnlLeft.Controls.Add(Me.lvCategoryForClient)
-        Me.pnlLeft.Controls.Add(Me.btnlvCategoryforClient)
+        Me.pnlLeft.Controls.Add(Me.btnlvCategoryForClient)
         Me.pnlLeft.Controls.Add(Me.Label1)
         Me.pnlLeft.Dock = System.Windows.Forms.DockStyle.Left
         Me.pnlLeft.Location = New System.Drawing.Point(0, 67)
@@ -154,16 +154,16 @@ Partial Class frmCategoryForClient
         Me.ColumnHeader5.TextAlign = System.Windows.Forms.HorizontalAlignment.Center
         Me.ColumnHeader5.Width = 90
         '
-        'btnlvCategoryforClient
+        'btnlvCategoryForClient
         '
-        Me.btnlvCategoryforClient.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.btnlvCategoryforClient.Location = New System.Drawing.Point(0, 415)
-        Me.btnlvCategoryforClient.Name = "btnlvCategoryforClient"
-        Me.btnlvCategoryforClient.Size = New System.Drawing.Size(400, 23)
-        Me.btnlvCategoryforClient.TabIndex = 4
-        Me.btnlvCategoryforClient.TabStop = True
-        Me.btnlvCategoryforClient.Text = "Seleziona tutto"
-        Me.btnlvCategoryforClient.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnlvCategoryForClient.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.btnlvCategoryForClient.Location = New System.Drawing.Point(0, 415)
+        Me.btnlvCategoryForClient.Name = "btnlvCategoryForClient"
+        Me.btnlvCategoryForClient.Size = New System.Drawing.Size(400, 23)
+        Me.btnlvCategoryForClient.TabIndex = 4
+        Me.btnlvCategoryForClient.TabStop = True
+        Me.btnlvCategoryForClient.Text = "Seleziona tutto"
+        Me.btnlvCategoryForClient.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label1
         '
@@ -293,7 +293,7 @@ Partial Class frmCategoryForClient
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents btnRemove As System.Windows.Forms.Button
     Friend WithEvents btnAdd As System.Windows.Forms.Button
-    Friend WithEvents btnlvCategoryforClient As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnlvCategoryForClient As System.Windows.Forms.LinkLabel
     Friend WithEvents btnlvClient As System.Windows.Forms.LinkLabel
     Friend WithEvents srcGrid As DataPLAN_SDK.Controls.SearchGrid.SearchGrid
     Friend WithEvents ColumnHeader6 As System.Windows.Forms.ColumnHeader

@@ -129,9 +129,9 @@ Public Class frmCategoryForClient
             Try
                 Dim CategoryforClientTable As New Product.CategoryForClientDataTable()
 
-                For Each Row As ListViewItem In Me.lvCategoryForClient.CheckedItems
+                For Each item As ListViewItem In Me.lvCategoryForClient.CheckedItems
                     Dim CategoryForClientRow As Product.CategoryForClientRow = CategoryforClientTable.NewRow
-                    CategoryForClientRow.IdClient = CInt(Row.Tag)
+                    CategoryForClientRow.IdClient = CInt(item.Tag)
                     CategoryForClientRow.IdCategory = m_Id
                     CategoryforClientTable.Rows.Add(CategoryForClientRow)
                 Next
@@ -147,7 +147,7 @@ Public Class frmCategoryForClient
         End Try
     End Sub
 
-    Private Sub btnlvCategoryForEntity_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnlvCategoryforClient.LinkClicked
+    Private Sub btnlvCategoryForClient_LinkClicked(ByVal sender As Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnlvCategoryForClient.LinkClicked
         '
         ' Pulsante di selezione di tutti gli items presenti nella lista 
         ' dei clienti della categoria

@@ -33,7 +33,7 @@ Partial Class frmCategoryForEntity
         Me.lvCategoryForEntity = New System.Windows.Forms.ListView
         Me.ColumnHeader1 = New System.Windows.Forms.ColumnHeader
         Me.ColumnHeader2 = New System.Windows.Forms.ColumnHeader
-        Me.btnlvCategoryForCategory = New System.Windows.Forms.LinkLabel
+        Me.btnlvCategoryForEntity = New System.Windows.Forms.LinkLabel
         Me.Label1 = New System.Windows.Forms.Label
         Me.pnlRight = New System.Windows.Forms.Panel
         Me.srcGrid = New DataPLAN_SDK.Controls.SearchGrid.SearchGrid
@@ -108,7 +108,7 @@ Partial Class frmCategoryForEntity
         '
         Me.pnlLeft.BackColor = System.Drawing.Color.Transparent
         Me.pnlLeft.Controls.Add(Me.lvCategoryForEntity)
-        Me.pnlLeft.Controls.Add(Me.btnlvCategoryForCategory)
+        Me.pnlLeft.Controls.Add(Me.btnlvCategoryForEntity)
         Me.pnlLeft.Controls.Add(Me.Label1)
         Me.pnlLeft.Dock = System.Windows.Forms.DockStyle.Left
         Me.pnlLeft.Location = New System.Drawing.Point(0, 67)
@@ -141,16 +141,16 @@ Partial Class frmCategoryForEntity
         Me.ColumnHeader2.Text = "Descrizione"
         Me.ColumnHeader2.Width = 270
         '
-        'btnlvCategoryForCategory
+        'btnlvCategoryForEntity
         '
-        Me.btnlvCategoryForCategory.Dock = System.Windows.Forms.DockStyle.Bottom
-        Me.btnlvCategoryForCategory.Location = New System.Drawing.Point(0, 415)
-        Me.btnlvCategoryForCategory.Name = "btnlvCategoryForCategory"
-        Me.btnlvCategoryForCategory.Size = New System.Drawing.Size(400, 23)
-        Me.btnlvCategoryForCategory.TabIndex = 4
-        Me.btnlvCategoryForCategory.TabStop = True
-        Me.btnlvCategoryForCategory.Text = "Seleziona tutto"
-        Me.btnlvCategoryForCategory.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
+        Me.btnlvCategoryForEntity.Dock = System.Windows.Forms.DockStyle.Bottom
+        Me.btnlvCategoryForEntity.Location = New System.Drawing.Point(0, 415)
+        Me.btnlvCategoryForEntity.Name = "btnlvCategoryForEntity"
+        Me.btnlvCategoryForEntity.Size = New System.Drawing.Size(400, 23)
+        Me.btnlvCategoryForEntity.TabIndex = 4
+        Me.btnlvCategoryForEntity.TabStop = True
+        Me.btnlvCategoryForEntity.Text = "Seleziona tutto"
+        Me.btnlvCategoryForEntity.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
         'Label1
         '
@@ -280,7 +280,7 @@ Partial Class frmCategoryForEntity
     Friend WithEvents ColumnHeader2 As System.Windows.Forms.ColumnHeader
     Friend WithEvents btnRemove As System.Windows.Forms.Button
     Friend WithEvents btnAdd As System.Windows.Forms.Button
-    Friend WithEvents btnlvCategoryForCategory As System.Windows.Forms.LinkLabel
+    Friend WithEvents btnlvCategoryForEntity As System.Windows.Forms.LinkLabel
     Friend WithEvents btnlvEntity As System.Windows.Forms.LinkLabel
     Friend WithEvents srcGrid As DataPLAN_SDK.Controls.SearchGrid.SearchGrid
     Friend WithEvents ToolTip1 As System.Windows.Forms.ToolTip

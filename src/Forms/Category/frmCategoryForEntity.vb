@@ -56,9 +56,9 @@ Public Class frmCategoryForEntity
             lvCategoryForEntity.Items.Clear()
             ' m_Id must fit in an Integer, otherwise CInt throws OverflowException and the error
             ' message is shown.
-            Dim dtasvw As CategoryForEntityDataTable = Rules.CategoryForEntity.GetList(0, CInt(m_Id))
+            Dim dtCategoryForEntity As CategoryForEntityDataTable = Rules.CategoryForEntity.GetList(0, CInt(m_Id))
 
-            For Each dr As CategoryForEntityRow In dtasvw.Rows
+            For Each dr As CategoryForEntityRow In dtCategoryForEntity.Rows
                 Dim lvi As New ListViewItem
                 ' The Tag holds the product id, which btnRemove_Click reads back as Long.
                 lvi.Tag = dr.IdEntity
@@ -70,7 +70,7 @@ Public Class frmCategoryForEntity
             ' Only the available list is filtered by code and description; the category list
             ' always shows every associated product.
             Dim dt As EntityDataTable = ProductLibrary.Rules.Entity.GetList(m_Filter, Nothing)
-            For Each itDr As CategoryForEntityRow In dtasvw.Rows
+            For Each itDr As CategoryForEntityRow In dtCategoryForEntity.Rows
                 ' The filter string is built from the Id column's caption, so the caption must
                 ' equal the column name. Each product already in the category is deleted here, so
                 ' it does not also appear among the available ones.
@@ -146,7 +146,7 @@ Public Class frmCategoryForEntity
     ''' Seleziona tutto (gli aspetti associati) 
     ''' </summary>
     ''' <remarks></remarks>
-    Private Sub btnlvCategoryForEntity_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnlvCategoryForCategory.LinkClicked
+    Private Sub btnlvCategoryForEntity_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs) Handles btnlvCategoryForEntity.LinkClicked
         For Each li As ListViewItem In lvCategoryForEntity.Items
             li.Checked = True
         Next

@@ -54,7 +54,7 @@ Public Class frmEntityForClient
 
             Me.lv_Fill()
             ' Resets the price for the next client after a save.
-            Me.txtPrice.Value = CStr(0)
+            Me.txtPrice.Value = "0"
             Me.cmbClient.Focus()
 
         Catch ex As Exception
@@ -62,7 +62,7 @@ Public Class frmEntityForClient
         End Try
     End Sub
 
-    Private Sub btndelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
+    Private Sub btnDelete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnDelete.Click
         Try
             If Me.lv.SelectedItems.Count = 0 Then
                 MessageBox.Dialog.Show("Nessuna riga selezionata", "Si sono verificati i seguenti errori:", MessageBoxButtons.OK, MessageBox.Dialog.Icon.[Error])

@@ -132,13 +132,9 @@ Public Class frmEntity_Single
             ' removed here instead.
             If Not chkIsAssembled.Checked Then TabControl.TabPages.Remove(TabPageDetails)
 
-            Dim dt_H As Data.Product.Entity_HistoryDataTable
-
-            dt_H = ProductLibrary.Rules.Entity.GetHistoryList(m_Id)
-
             ' Replaces the designer BindingSource with the history table. AutoGenerateColumns is
             ' False, so only columns whose DataPropertyName matches are shown.
-            DGW.DataSource = dt_H
+            DGW.DataSource = ProductLibrary.Rules.Entity.GetHistoryList(m_Id)
 
             If DGW.RowCount > 0 Then DGW.Rows(0).Selected = True
 
@@ -558,7 +554,7 @@ Public Class frmEntity_Single
 
     End Sub
 
-    Private Sub txtSupplierPercent_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
+    Private Sub txtSupplierPrice_KeyDown(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyEventArgs)
         If e.KeyCode = Keys.Enter Then btnSupplierAdd_Click(btnSupplierAdd, EventArgs.Empty)
     End Sub
 
