@@ -54,9 +54,6 @@ Namespace Common
 
             Dim m_list As New Generic.List(Of ListViewItem)
             Dim m_Group As New ListViewGroup(Rules.Setting.Common.EntityName, Rules.Setting.Common.EntityDescription)
-            Dim v As Version
-
-            v = Rules.Setting.DB.Version
 
             Dim item As ListViewItem
 

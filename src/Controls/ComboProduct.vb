@@ -65,8 +65,8 @@ Namespace Controls
             Get
                 ' Returns an empty string when nothing is selected.
                 If Not IsNothing(Me.cmb.SelectedItem) Then
-                    Dim oPeopleClient As New ProductLibrary.Data.Product.CategoryDataTable
-                    Return CType(Me.cmb.SelectedItem(oPeopleClient.DescriptionColumn.Caption), String)
+                    Dim oCategoryTable As New ProductLibrary.Data.Product.CategoryDataTable
+                    Return CType(Me.cmb.SelectedItem(oCategoryTable.DescriptionColumn.Caption), String)
                 Else
                     Return String.Empty
                 End If
@@ -148,8 +148,7 @@ Namespace Controls
             ' Any exception while loading is discarded and no message is shown.
             Try
                 If Not IsNothing(Me.cmb) Then
-                    Dim dt As New ProductLibrary.Data.Product.EntityDataTable
-                    dt = ProductLibrary.Rules.Entity.GetList(New ProductLibrary.Rules.Entity.SearchFilter(), Nothing)
+                    Dim dt As ProductLibrary.Data.Product.EntityDataTable = ProductLibrary.Rules.Entity.GetList(New ProductLibrary.Rules.Entity.SearchFilter(), Nothing)
                     If m_InsertRowEmpty Then
                         Utility.InsertRowEmpty(dt, _
                                                dt.IdColumn.Caption, _

@@ -57,8 +57,8 @@ Namespace Controls
                 ' Returns an empty string when nothing is selected. Otherwise it reads the
                 ' description column of the selected row.
                 If Not IsNothing(Me.cmb.SelectedItem) Then
-                    Dim oPeopleClient As New ProductLibrary.Data.Product.CategoryDataTable
-                    Return CType(Me.cmb.SelectedItem(oPeopleClient.DescriptionColumn.Caption), String)
+                    Dim oCategoryTable As New ProductLibrary.Data.Product.CategoryDataTable
+                    Return CType(Me.cmb.SelectedItem(oCategoryTable.DescriptionColumn.Caption), String)
                 Else
                     Return String.Empty
                 End If
@@ -112,8 +112,7 @@ Namespace Controls
             ' Any exception while loading is discarded and no message is shown.
             Try
                 If Not IsNothing(Me.cmb) Then
-                    Dim dt As New ProductLibrary.Data.Product.CategoryDataTable
-                    dt = ProductLibrary.Rules.Category.GetList(Nothing)
+                    Dim dt As ProductLibrary.Data.Product.CategoryDataTable = ProductLibrary.Rules.Category.GetList(Nothing)
                     ' Members are set before DataSource so the binding uses these columns from the
                     ' start.
                     Me.cmb.DisplayMember = dt.DescriptionColumn.Caption

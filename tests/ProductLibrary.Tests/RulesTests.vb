@@ -127,7 +127,7 @@ Public Class RulesTests
     Public Sub TrashListsTrashedProductsWithTheirLastDeleteDate()
         Dim a = Add(Card("A")), b = Add(Card("B"))
         Entity.Trash(a)
-        fx.Exec("UPDATE Entity_History SET HistoryDate='2020-01-01 10:00:00' WHERE HistoryIdAction=3")
+        fx.Exec("UPDATE Entity_History SET HistoryDate='2020-01-01 10:00:00' WHERE HistoryIdAction=" & HistoryAction.Trash)
         Entity.UnTrash(a)
         Entity.Trash(a)
         Entity.Trash(b)

@@ -1,7 +1,7 @@
 Imports ProductLibrary.Forms.Category
 Imports Dialog = xPlanToolkit.Windows.Form.MessageBox.Dialog
 
-' The category screens (jobs 14, 15, 16) and ComboProductCategory (job 20), driven through their
+' The category screens and ComboProductCategory, driven through their
 ' controls. Every message box is answered Yes and recorded, so an error shows up in the list.
 <Collection("Archive")> _
 Public Class frmCategoryTests
